@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbSQType_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents rtbTX_RAN_4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDestID_4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmbTXCallType_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblGenUnitID As System.Windows.Forms.Label
+    Friend WithEvents tlpNXDNparms_CH3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmbTX_Encrypt_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblNXDNparmsCH_3 As System.Windows.Forms.Label
+    Friend WithEvents rtbRX_RAN_3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRX_Group_3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmbSQType_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents rtbTX_RAN_3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDestID_3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmbTXCallType_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents tpEncryption As System.Windows.Forms.TabPage
+    Friend WithEvents lblKeyTag As System.Windows.Forms.Label
+    Friend WithEvents lblKeyReceive As System.Windows.Forms.Label
+    Friend WithEvents rtbKeyTag As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmdZeroKeyData As System.Windows.Forms.Button
+    Friend WithEvents dgvKeyData As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvKeyDataKeyNumb As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvKeyDataKey As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvKeyDataKeyTag As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvcolKeyData As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmbKeyReceive As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdEntKeyData As System.Windows.Forms.Button
+    Friend WithEvents tpAnalogOpt As System.Windows.Forms.TabPage
+    Friend WithEvents pnlAnalogParam As Panel
+    Public WithEvents cmbTX_Tone_CH5 As ComboBox
+    Public WithEvents cmbRX_Tone_CH5 As ComboBox
+    Public WithEvents chkTx300HzHPF_CH5 As CheckBox
+    Public WithEvents chkQCEncodePolCH5 As CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH5 As CheckBox
+    Public WithEvents chkQCDecodePolCH5 As CheckBox
+    Public WithEvents chk300HzHPF_CH5 As CheckBox
+    Friend WithEvents lblAnalogparms_CH5 As Label
+    Public WithEvents cmbRX_Tone_CH6 As ComboBox
+    Public WithEvents cmbTX_Tone_CH6 As ComboBox
+    Friend WithEvents lblAnalogparms_CH6 As Label
+    Public WithEvents chk300HzHPF_CH6 As CheckBox
+    Public WithEvents chkQCDecodePolCH6 As CheckBox
+    Public WithEvents chkTx300HzHPF_CH6 As CheckBox
+    Public WithEvents chkQCEncodePolCH6 As CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH6 As CheckBox
+    Public WithEvents cmbTX_Tone_CH8 As ComboBox
+End Class

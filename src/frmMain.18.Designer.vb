@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblAnalogparms_CH8 As System.Windows.Forms.Label
+    Public WithEvents cmbRX_Tone_CH8 As System.Windows.Forms.ComboBox
+    Public WithEvents chk300HzHPF_CH8 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCDecodePolCH8 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH8 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH8 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCEncodePolCH8 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAnalogparms_CH7 As System.Windows.Forms.Label
+    Public WithEvents chkQCEncodePolCH7 As System.Windows.Forms.CheckBox
+    Public WithEvents cmbRX_Tone_CH7 As System.Windows.Forms.ComboBox
+    Public WithEvents chk300HzHPF_CH7 As System.Windows.Forms.CheckBox
+    Public WithEvents cmbTX_Tone_CH7 As System.Windows.Forms.ComboBox
+    Public WithEvents chkTxClearToTalkEnaCH7 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCDecodePolCH7 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH7 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAnalogparms_CH3 As System.Windows.Forms.Label
+    Public WithEvents chk300HzHPF_CH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAnalogparms_CH4 As System.Windows.Forms.Label
+    Public WithEvents chk300HzHPF_CH4 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH4 As System.Windows.Forms.CheckBox
+    Public WithEvents chk300HzHPF_CH2 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAnalogparms_CH2 As System.Windows.Forms.Label
+    Friend WithEvents lblTxClearToTalkEna As System.Windows.Forms.Label
+    Public WithEvents chkTxClearToTalkEnaCH2 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAnalogparms_CH1 As System.Windows.Forms.Label
+    Public WithEvents chk300HzHPF_CH1 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTx300HzHPF_CH1 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH3 As System.Windows.Forms.CheckBox
+    Public WithEvents chkTxClearToTalkEnaCH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl300HzHPF As System.Windows.Forms.Label
+    Friend WithEvents lblQCDecodePol As System.Windows.Forms.Label
+    Friend WithEvents lblAnalogparms_CH As System.Windows.Forms.Label
+    Friend WithEvents tpAudio As System.Windows.Forms.TabPage
+    Friend WithEvents cmbSelectChan2 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbTXGN As System.Windows.Forms.GroupBox
+    Friend WithEvents rbNXDNgain22dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain19dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain16dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain12dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain9dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain6dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain3dB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNgain0dB As System.Windows.Forms.RadioButton
+    Friend WithEvents gbNXDNTX As System.Windows.Forms.GroupBox
+    Friend WithEvents hsNXDNgain As System.Windows.Forms.HScrollBar
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbPwr_Other As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPwr_9 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPwr_6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPwr_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Connector As System.Windows.Forms.Label
+    Friend WithEvents rbCon_Other As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCon_S As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbConnector As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbCon_M As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCon_B As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbSubBand As System.Windows.Forms.RichTextBox
+    Friend WithEvents lbl_SubBand As System.Windows.Forms.Label
+    Friend WithEvents rbSBOther As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSB_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSB_M As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSB_G As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSB_B As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSB_A As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Bandwidth As System.Windows.Forms.Label
+    Friend WithEvents rbBW_Other As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbBandwidth As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbBW_W As System.Windows.Forms.RadioButton
+    Friend WithEvents rbBW_N As System.Windows.Forms.RadioButton
+    Friend WithEvents rbBW_S As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbUHF4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUHF3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbVHF2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbVHF1 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbStatus As System.Windows.Forms.GroupBox
+    Friend WithEvents lblProg As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmdMonitor As System.Windows.Forms.Button
+    Friend WithEvents cmdCommitROM As System.Windows.Forms.Button
+    Friend WithEvents cmdReadRadio As System.Windows.Forms.Button
+    Friend WithEvents cmdTX_RX As System.Windows.Forms.Button
+    Friend WithEvents gbterminal As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbTerminal As System.Windows.Forms.RichTextBox
+    Friend WithEvents flpMain As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents gbMonPol As System.Windows.Forms.GroupBox
+    Friend WithEvents rbMonInputPolLo As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMonInputPolHi As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbCTS_Pol_Lo As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCTS_Pol_Hi As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbRNET As System.Windows.Forms.RadioButton
+    Friend WithEvents rbHiLoPwr As System.Windows.Forms.RadioButton
+    Friend WithEvents flpBandwidthCH2 As System.Windows.Forms.FlowLayoutPanel
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbNXDNbwSCH2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNbwNCH2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbANALOGCH2 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblFreqChanNumb_2 As System.Windows.Forms.Label
+    Friend WithEvents rtbRXFreq_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbTXFreq_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents tlpFrequency_1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpFrequency_2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents tlpDevBal_2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents pnlNXDN As System.Windows.Forms.Panel
+    Friend WithEvents tlpAnalogparms_CH5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpAnalogparms_CH6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpAnalogparms_CH3 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents cmbTX_Tone_CH3 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbRX_Tone_CH3 As System.Windows.Forms.ComboBox
+    Public WithEvents chkQCDecodePolCH3 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCEncodePolCH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents tlpAnalogparms_CH8 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpAnalogparms_CH4 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents cmbTX_Tone_CH4 As System.Windows.Forms.ComboBox
+    Public WithEvents chkQCDecodePolCH4 As System.Windows.Forms.CheckBox
+    Public WithEvents cmbRX_Tone_CH4 As System.Windows.Forms.ComboBox
+    Public WithEvents chkQCEncodePolCH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents tlpAnalogparms_CH7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpAnalogparms_CH2 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents cmbRX_Tone_CH2 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbTX_Tone_CH2 As System.Windows.Forms.ComboBox
+    Public WithEvents chkQCDecodePolCH2 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCEncodePolCH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents tlpAnalogparms_CH1 As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents cmbRX_Tone_CH1 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbTX_Tone_CH1 As System.Windows.Forms.ComboBox
+    Public WithEvents chkQCEncodePolCH1 As System.Windows.Forms.CheckBox
+    Public WithEvents chkQCDecodePolCH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents tlpAnalogparms As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblTX_Tone As System.Windows.Forms.Label
+    Friend WithEvents lblTx300HzHPF As System.Windows.Forms.Label
+    Friend WithEvents lblQCEncodePol As System.Windows.Forms.Label
+    Friend WithEvents lblRX_Tone As System.Windows.Forms.Label
+    Friend WithEvents btnZeroIzeAll As System.Windows.Forms.Button
+    Friend WithEvents rbAnalogMicIn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAnalogAuxIn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNMicIn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNXDNAuxIn As System.Windows.Forms.RadioButton
+End Class
