@@ -213,6 +213,10 @@ Module Globals
     Public Reading As Boolean
     Public startup As Boolean = True
     Public ChangesMade As Integer = 0
+    'Bits of ChangesMade
+    Public Enum DataChanged As Integer
+        NXDNGroupSettings = &H800
+    End Enum
     Public ProgramWait As Integer = 0
     Public TX_TimeOut As UInt16
     Public ProgBar1Num As Integer

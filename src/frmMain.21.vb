@@ -294,7 +294,7 @@ Partial Public Class frmMain
                             ' (longer tags keep only the last 10), "k", then the 1-based key
                             ' number as two digits. Example: tag 1234 at KeyIndex 0 gives
                             ' "*520000001234k01". LTrim strips the sign space that Str adds.
-                            sString = "*52" & Right("0000000000" & rtbKeyTag.Text, 10) & "k" & Right("00" & LTrim(Str(KeyIndex + 1)), 2) & vbCr
+                            sString = "*52" & Microsoft.VisualBasic.Right("0000000000" & rtbKeyTag.Text, 10) & "k" & Microsoft.VisualBasic.Right("00" & LTrim(Str(KeyIndex + 1)), 2) & vbCr
                             ' The frame goes straight to the port rather than through SendCmd, so
                             ' no reply is checked.
                             SerialPort1.Write(sString)

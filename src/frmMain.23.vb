@@ -30,18 +30,18 @@ Partial Public Class frmMain
                     ' Flags the customer ID as changed in the ChangesMade bit mask.
                     ChangesMade = ChangesMade Or &H1000
                     ' The box can hold 36 characters, but only the first 35 are stored and sent.
-                    rtbCustID.Text = Left(rtbCustID.Text, 35)
-                    ProductID.CustomerIDNum = rtbCustID.Text
+                    rtbCustID.Text = Microsoft.VisualBasic.Left(rtbCustID.Text, 35)
+                    RadioData.ProductID.CustomerIDNum = rtbCustID.Text
                     If (ChangesMade And &H1000) = &H1000 Then
                         Dim HexString As String = ""
                         ' Always produces 35 character slots, so the ID field has a fixed width
                         ' whatever the text length. Slots past the end of the text are padded with
                         ' "00", and an empty ID sends 35 "00" pairs.
                         For i As Integer = 0 To 34
-                            If (i + 1 <= Len(ProductID.CustomerIDNum)) And (Len(ProductID.CustomerIDNum) <> 0) Then
+                            If (i + 1 <= Len(RadioData.ProductID.CustomerIDNum)) And (Len(RadioData.ProductID.CustomerIDNum) <> 0) Then
                                 ' Each character becomes the hex of its code. For example, "AB"
                                 ' gives "4142" followed by 33 "00" pairs.
-                                HexString = HexString & Hex(Asc(Mid(ProductID.CustomerIDNum, i + 1, 1)))
+                                HexString = HexString & Hex(Asc(Mid(RadioData.ProductID.CustomerIDNum, i + 1, 1)))
                             Else
                                 HexString = HexString & "00"
                             End If
@@ -57,7 +57,7 @@ Partial Public Class frmMain
             KeyAscii = 0
         End If
         '____________ override above if not valid __________
-        ProductID.CustomerIDNum = rtbCustID.Text
+        RadioData.ProductID.CustomerIDNum = rtbCustID.Text
         ' Writes the possibly zeroed key back to the event. A zero key is marked Handled so the
         ' box ignores it, which covers both Enter and keys rejected when the box is full.
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -289,7 +289,7 @@ Partial Public Class frmMain
 
         ' The arrays are zero based, so index 0 is channel 1 and index N-1 is channel N. A
         ' non-zero entry adds 64.
-        If ANALOGPrefs.btNXDNorANALOG(0) Then
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(0) Then
             myValue = myValue + 64
         End If
         ' The sent bits are read from the check boxes, not from the ANALOGPrefs bytes that the
@@ -323,36 +323,36 @@ Partial Public Class frmMain
         ' complement within a byte, for example &H2 with &HFD, and the other bits in the stored
         ' byte are left unchanged.
         If chkTxClearToTalkEnaCH1.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxCTT(0) = ANALOGPrefs.btTxCTT(0) Or &H2
+            RadioData.ANALOGPrefs.btTxCTT(0) = RadioData.ANALOGPrefs.btTxCTT(0) Or &H2
         Else
-            ANALOGPrefs.btTxCTT(0) = ANALOGPrefs.btTxCTT(0) And &HFD
+            RadioData.ANALOGPrefs.btTxCTT(0) = RadioData.ANALOGPrefs.btTxCTT(0) And &HFD
         End If
         Save_Ch1_checkboxes()
     End Sub
 
     Private Sub chkBCLTxInhibitCH1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBCLTxInhibitCH1.Click
         If chkBCLTxInhibitCH1.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxBCL(0) = ANALOGPrefs.btTxBCL(0) Or &H4
+            RadioData.ANALOGPrefs.btTxBCL(0) = RadioData.ANALOGPrefs.btTxBCL(0) Or &H4
         Else
-            ANALOGPrefs.btTxBCL(0) = ANALOGPrefs.btTxBCL(0) And &HFB
+            RadioData.ANALOGPrefs.btTxBCL(0) = RadioData.ANALOGPrefs.btTxBCL(0) And &HFB
         End If
         Save_Ch1_checkboxes()
     End Sub
 
     Private Sub chk300HzHPF_CH1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk300HzHPF_CH1.Click
         If chk300HzHPF_CH1.CheckState = CheckState.Checked Then
-            ANALOGPrefs.bt300HzHPF(0) = ANALOGPrefs.bt300HzHPF(0) Or &H10
+            RadioData.ANALOGPrefs.bt300HzHPF(0) = RadioData.ANALOGPrefs.bt300HzHPF(0) Or &H10
         Else
-            ANALOGPrefs.bt300HzHPF(0) = ANALOGPrefs.bt300HzHPF(0) And &HEF
+            RadioData.ANALOGPrefs.bt300HzHPF(0) = RadioData.ANALOGPrefs.bt300HzHPF(0) And &HEF
         End If
         Save_Ch1_checkboxes()
     End Sub
 
     Private Sub chkTx300HzHPF_CH1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTx300HzHPF_CH1.Click
         If chkTx300HzHPF_CH1.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTx300HzHPF(0) = ANALOGPrefs.btTx300HzHPF(0) Or &H20
+            RadioData.ANALOGPrefs.btTx300HzHPF(0) = RadioData.ANALOGPrefs.btTx300HzHPF(0) Or &H20
         Else
-            ANALOGPrefs.btTx300HzHPF(0) = ANALOGPrefs.btTx300HzHPF(0) And &HDF
+            RadioData.ANALOGPrefs.btTx300HzHPF(0) = RadioData.ANALOGPrefs.btTx300HzHPF(0) And &HDF
         End If
         Save_Ch1_checkboxes()
     End Sub
@@ -366,7 +366,7 @@ Partial Public Class frmMain
 
         Dim myValue As Integer = 0
 
-        If ANALOGPrefs.btNXDNorANALOG(1) Then
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(1) Then
             myValue = myValue + 64
         End If
         If chkTx300HzHPF_CH2.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -388,9 +388,9 @@ Partial Public Class frmMain
 
     Private Sub chkTxClearToTalkEnaCH2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTxClearToTalkEnaCH2.Click
         If chkTxClearToTalkEnaCH2.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxCTT(1) = ANALOGPrefs.btTxCTT(1) Or &H2
+            RadioData.ANALOGPrefs.btTxCTT(1) = RadioData.ANALOGPrefs.btTxCTT(1) Or &H2
         Else
-            ANALOGPrefs.btTxCTT(1) = ANALOGPrefs.btTxCTT(1) And &HFD
+            RadioData.ANALOGPrefs.btTxCTT(1) = RadioData.ANALOGPrefs.btTxCTT(1) And &HFD
         End If
         Save_ch2_checkboxes()
     End Sub
@@ -401,27 +401,27 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub chkQCLTxInhibitCH2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBCLTxInhibitCH2.Click
         If chkBCLTxInhibitCH2.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxBCL(1) = ANALOGPrefs.btTxBCL(1) Or &H4
+            RadioData.ANALOGPrefs.btTxBCL(1) = RadioData.ANALOGPrefs.btTxBCL(1) Or &H4
         Else
-            ANALOGPrefs.btTxBCL(1) = ANALOGPrefs.btTxBCL(1) And &HFB
+            RadioData.ANALOGPrefs.btTxBCL(1) = RadioData.ANALOGPrefs.btTxBCL(1) And &HFB
         End If
         Save_ch2_checkboxes()
     End Sub
 
     Private Sub chk300HzHPF_CH2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk300HzHPF_CH2.Click
         If chk300HzHPF_CH2.CheckState = CheckState.Checked Then
-            ANALOGPrefs.bt300HzHPF(1) = ANALOGPrefs.bt300HzHPF(1) Or &H10
+            RadioData.ANALOGPrefs.bt300HzHPF(1) = RadioData.ANALOGPrefs.bt300HzHPF(1) Or &H10
         Else
-            ANALOGPrefs.bt300HzHPF(1) = ANALOGPrefs.bt300HzHPF(1) And &HEF
+            RadioData.ANALOGPrefs.bt300HzHPF(1) = RadioData.ANALOGPrefs.bt300HzHPF(1) And &HEF
         End If
         Save_ch2_checkboxes()
     End Sub
 
     Private Sub chkTx300HzHPF_CH2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTx300HzHPF_CH2.Click
         If chkTx300HzHPF_CH2.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTx300HzHPF(1) = ANALOGPrefs.btTx300HzHPF(1) Or &H20
+            RadioData.ANALOGPrefs.btTx300HzHPF(1) = RadioData.ANALOGPrefs.btTx300HzHPF(1) Or &H20
         Else
-            ANALOGPrefs.btTx300HzHPF(1) = ANALOGPrefs.btTx300HzHPF(1) And &HDF
+            RadioData.ANALOGPrefs.btTx300HzHPF(1) = RadioData.ANALOGPrefs.btTx300HzHPF(1) And &HDF
         End If
         Save_ch2_checkboxes()
     End Sub
@@ -435,7 +435,7 @@ Partial Public Class frmMain
 
         Dim myValue As Integer = 0
 
-        If ANALOGPrefs.btNXDNorANALOG(2) Then
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(2) Then
             myValue = myValue + 64
         End If
         If chkTx300HzHPF_CH3.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -457,36 +457,36 @@ Partial Public Class frmMain
 
     Private Sub chkTxClearToTalkEnaCH3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTxClearToTalkEnaCH3.Click
         If chkTxClearToTalkEnaCH3.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxCTT(2) = ANALOGPrefs.btTxCTT(2) Or &H2
+            RadioData.ANALOGPrefs.btTxCTT(2) = RadioData.ANALOGPrefs.btTxCTT(2) Or &H2
         Else
-            ANALOGPrefs.btTxCTT(2) = ANALOGPrefs.btTxCTT(2) And &HFD
+            RadioData.ANALOGPrefs.btTxCTT(2) = RadioData.ANALOGPrefs.btTxCTT(2) And &HFD
         End If
         Save_ch3_checkboxes()
     End Sub
 
     Private Sub chkQCLTxInhibitCH3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBCLTxInhibitCH3.Click
         If chkBCLTxInhibitCH3.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxBCL(2) = ANALOGPrefs.btTxBCL(2) Or &H4
+            RadioData.ANALOGPrefs.btTxBCL(2) = RadioData.ANALOGPrefs.btTxBCL(2) Or &H4
         Else
-            ANALOGPrefs.btTxBCL(2) = ANALOGPrefs.btTxBCL(2) And &HFB
+            RadioData.ANALOGPrefs.btTxBCL(2) = RadioData.ANALOGPrefs.btTxBCL(2) And &HFB
         End If
         Save_ch3_checkboxes()
     End Sub
 
     Private Sub chk300HzHPF_CH3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk300HzHPF_CH3.Click
         If chk300HzHPF_CH3.CheckState = CheckState.Checked Then
-            ANALOGPrefs.bt300HzHPF(2) = ANALOGPrefs.bt300HzHPF(2) Or &H10
+            RadioData.ANALOGPrefs.bt300HzHPF(2) = RadioData.ANALOGPrefs.bt300HzHPF(2) Or &H10
         Else
-            ANALOGPrefs.bt300HzHPF(2) = ANALOGPrefs.bt300HzHPF(2) And &HEF
+            RadioData.ANALOGPrefs.bt300HzHPF(2) = RadioData.ANALOGPrefs.bt300HzHPF(2) And &HEF
         End If
         Save_ch3_checkboxes()
     End Sub
 
     Private Sub chkTx300HzHPF_CH3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTx300HzHPF_CH3.Click
         If chkTx300HzHPF_CH3.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTx300HzHPF(2) = ANALOGPrefs.btTx300HzHPF(2) Or &H20
+            RadioData.ANALOGPrefs.btTx300HzHPF(2) = RadioData.ANALOGPrefs.btTx300HzHPF(2) Or &H20
         Else
-            ANALOGPrefs.btTx300HzHPF(2) = ANALOGPrefs.btTx300HzHPF(2) And &HDF
+            RadioData.ANALOGPrefs.btTx300HzHPF(2) = RadioData.ANALOGPrefs.btTx300HzHPF(2) And &HDF
         End If
         Save_ch3_checkboxes()
     End Sub
@@ -500,7 +500,7 @@ Partial Public Class frmMain
 
         Dim myValue As Integer = 0
 
-        If ANALOGPrefs.btNXDNorANALOG(3) Then
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(3) Then
             myValue = myValue + 64
         End If
         If chkTx300HzHPF_CH4.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -522,36 +522,36 @@ Partial Public Class frmMain
 
     Private Sub chkTxClearToTalkEnaCH4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTxClearToTalkEnaCH4.Click
         If chkTxClearToTalkEnaCH4.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxCTT(3) = ANALOGPrefs.btTxCTT(3) Or &H2
+            RadioData.ANALOGPrefs.btTxCTT(3) = RadioData.ANALOGPrefs.btTxCTT(3) Or &H2
         Else
-            ANALOGPrefs.btTxCTT(3) = ANALOGPrefs.btTxCTT(3) And &HFD
+            RadioData.ANALOGPrefs.btTxCTT(3) = RadioData.ANALOGPrefs.btTxCTT(3) And &HFD
         End If
         Save_ch4_checkboxes()
     End Sub
 
     Private Sub chkQCLTxInhibitCH4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBCLTxInhibitCH4.Click
         If chkBCLTxInhibitCH4.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTxBCL(3) = ANALOGPrefs.btTxBCL(3) Or &H4
+            RadioData.ANALOGPrefs.btTxBCL(3) = RadioData.ANALOGPrefs.btTxBCL(3) Or &H4
         Else
-            ANALOGPrefs.btTxBCL(3) = ANALOGPrefs.btTxBCL(3) And &HFB
+            RadioData.ANALOGPrefs.btTxBCL(3) = RadioData.ANALOGPrefs.btTxBCL(3) And &HFB
         End If
         Save_ch4_checkboxes()
     End Sub
 
     Private Sub chk300HzHPF_CH4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk300HzHPF_CH4.Click
         If chk300HzHPF_CH4.CheckState = CheckState.Checked Then
-            ANALOGPrefs.bt300HzHPF(3) = ANALOGPrefs.bt300HzHPF(3) Or &H10
+            RadioData.ANALOGPrefs.bt300HzHPF(3) = RadioData.ANALOGPrefs.bt300HzHPF(3) Or &H10
         Else
-            ANALOGPrefs.bt300HzHPF(3) = ANALOGPrefs.bt300HzHPF(3) And &HEF
+            RadioData.ANALOGPrefs.bt300HzHPF(3) = RadioData.ANALOGPrefs.bt300HzHPF(3) And &HEF
         End If
         Save_ch4_checkboxes()
     End Sub
 
     Private Sub chkTx300HzHPF_CH4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTx300HzHPF_CH4.Click
         If chkTx300HzHPF_CH4.CheckState = CheckState.Checked Then
-            ANALOGPrefs.btTx300HzHPF(3) = ANALOGPrefs.btTx300HzHPF(3) Or &H20
+            RadioData.ANALOGPrefs.btTx300HzHPF(3) = RadioData.ANALOGPrefs.btTx300HzHPF(3) Or &H20
         Else
-            ANALOGPrefs.btTx300HzHPF(3) = ANALOGPrefs.btTx300HzHPF(3) And &HDF
+            RadioData.ANALOGPrefs.btTx300HzHPF(3) = RadioData.ANALOGPrefs.btTx300HzHPF(3) And &HDF
         End If
         Save_ch4_checkboxes()
     End Sub

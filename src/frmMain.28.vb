@@ -441,7 +441,7 @@ Partial Public Class frmMain
     End Sub
 
     'restore from file then transfer to radio
-    Private Sub RestoreFromFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreFromFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFile.Click
         Dim MyVers As String = ""
         Dim MyPower As Single
         Dim MyModel As Byte

@@ -416,20 +416,20 @@ AAError:
         ProgressBar1.Refresh()
 
         ''Read Sq Settings
-        CarDetOnSet(0, 0) = outBuf(7590)
-        CarDetOnSet(0, 1) = outBuf(7591)
+        currAlignmentData.CarDetOnSet(0, 0) = outBuf(7590)
+        currAlignmentData.CarDetOnSet(0, 1) = outBuf(7591)
 
         ' The value is read as a negative 16-bit number in tenths. 0x9C, 0xFF gives 65436, then
         ' -100, shown as -10.
-        tmpIvalue = CarDetOnSet(0, 1) * 256 + CarDetOnSet(0, 0)
+        tmpIvalue = currAlignmentData.CarDetOnSet(0, 1) * 256 + currAlignmentData.CarDetOnSet(0, 0)
         tmpIvalue = (65536 - tmpIvalue) * -1.0
         tmpIvalue /= 10
         rtbHiSq.Text = tmpIvalue.ToString
         UpdateHiSq()
 
-        CarDetOffSet(0, 0) = outBuf(7592)
-        CarDetOffSet(0, 1) = outBuf(7593)
-        tmpIvalue = CarDetOffSet(0, 1) * 256 + CarDetOffSet(0, 0)
+        currAlignmentData.CarDetOffSet(0, 0) = outBuf(7592)
+        currAlignmentData.CarDetOffSet(0, 1) = outBuf(7593)
+        tmpIvalue = currAlignmentData.CarDetOffSet(0, 1) * 256 + currAlignmentData.CarDetOffSet(0, 0)
         tmpIvalue = (65536 - tmpIvalue) * -1.0
         tmpIvalue /= 10
         rtbLoSqSet.Text = tmpIvalue.ToString

@@ -205,6 +205,21 @@ Partial Public Class frmMain
     ''' CRC-32 over exactly 32 bytes of Key_image, table driven, starting from all ones and inverted
     ''' at the end.
     ''' </summary>
+    ''' <summary>
+    ''' Fills crc32Table with the reflected CRC-32 table of polynomial &amp;HEDB88320.
+    ''' </summary>
+    Public Sub CRC32Initialize()
+        Dim crc As Long
+
+        For i As Integer = 0 To 255
+            crc = i
+            For bit As Integer = 0 To 7
+                If (crc And 1) <> 0 Then crc = (crc >> 1) Xor &HEDB88320L Else crc = crc >> 1
+            Next
+            crc32Table(i) = crc
+        Next
+    End Sub
+
     Public Sub Calc_Crc32_for_Key()
         Dim crc32Temp As Long '32-bit temporary holding
         Dim crc32TempByte As Long 'byte from the string, to be pulled
@@ -254,7 +269,7 @@ Partial Public Class frmMain
         ' Each pair of hex characters becomes one byte, so a 64-character key fills Key_image(0)
         ' to (31) as the CRC expects.
         For i = 0 To Len(Keystr) Step +2
-            Key_image(J) = hex2decimal(Mid(Keystr, i + 1, 2))
+            Key_image(J) = hex2num(Mid(Keystr, i + 1, 2))
             J += 1
         Next i
 

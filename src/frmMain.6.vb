@@ -293,6 +293,70 @@ Partial Public Class frmMain
         Loop
     End Function
 
+    Private Sub UpgradeFirmwareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpgradeFirmwareToolStripMenuItem.Click
+        UpgradeFirmwareATSAMG55J19("")
+    End Sub
+
+    ''' <summary>
+    ''' Adds four bytes after LastRecord so that the CRC-32 of Srec_image(Start_of_App) to
+    ''' Srec_image(LastRecord) comes out as u32wantedcrc. The wanted register is run back through
+    ''' 32 bits with gf, the reversed polynomial, and the register the image left is taken off.
+    ''' </summary>
+    Public Sub Replace_CRC32()
+        Dim crc As UInt32 = &HFFFFFFFFUI
+        Dim fix As UInt32 = Not Convert.ToUInt32(u32wantedcrc, 16)
+        Dim i As Integer
+
+        CRC32Initialize()
+        For i = Start_of_App To LastRecord
+            crc = (crc >> 8) Xor CUInt(crc32Table((crc Xor Srec_image(i)) And &HFF))
+        Next
+        For i = 1 To 32
+            If (fix And &H80000000UI) <> 0 Then fix = (fix << 1) Xor gf Else fix = fix << 1
+        Next
+        fix = fix Xor crc
+        ' The four bytes go out low byte first.
+        For i = 1 To 4
+            LastRecord += 1
+            Srec_image(LastRecord) = fix And &HFF
+            fix = fix >> 8
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes Srec_image(Start_of_App) to Srec_image(LastRecord) to Path &amp; "\Srec_image.txt" as
+    ''' S2 records of up to 32 bytes, then one S5 record with their number. These are the lines
+    ''' that UpgradeFirmwareATSAMG55J19 sends to the boot loader.
+    ''' </summary>
+    Public Sub ProcessFlash()
+        Dim sw As IO.StreamWriter
+        Dim Line As String
+        Dim Records, Bytes, Sum As Integer
+
+        If Not DoFlash Then Exit Sub
+        sw = My.Computer.FileSystem.OpenTextFileWriter(Path & "\Srec_image.txt", False)
+        For Address As Integer = Start_of_App To LastRecord Step 32
+            Bytes = Math.Min(32, LastRecord - Address + 1)
+            ' The count covers the three address bytes, the data and the checksum.
+            Line = "S2" & formattedHexint(Bytes + 4, 2) & formattedHexint(Address, 6)
+            Sum = Bytes + 4 + (Address >> 16) + ((Address >> 8) And &HFF) + (Address And &HFF)
+            For i As Integer = Address To Address + Bytes - 1
+                Line &= formattedHex(Srec_image(i), 2)
+                Sum += Srec_image(i)
+            Next
+            Line &= formattedHexint((Not Sum) And &HFF, 2)
+            If debugBoot Then Debug.Print(Line)
+            sw.WriteLine(Line)
+            Records += 1
+        Next
+        sw.WriteLine("S503" & formattedHexint(Records, 4) & formattedHexint((Not (3 + (Records >> 8) + (Records And &HFF))) And &HFF, 2))
+        sw.Close()
+    End Sub
+
+    Private Sub cmdProgCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgCfg.Click
+        diaProgCfg.ShowDialog()
+    End Sub
+
     Private Sub cmdProgRadio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgRadio.Click
 
 

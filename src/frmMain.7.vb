@@ -90,6 +90,33 @@ Partial Public Class frmMain
 
     End Function
 
+    ' The status box is the first control of flpMain while it shows.
+    Public Sub SetStatus(ByVal StatusText As String)
+        lblProg.Text = StatusText
+        ProgressBar1.Value = 0
+        ProgressBar1.Visible = True
+        gbStatus.BringToFront()
+        gbStatus.Visible = True
+        gbStatus.Refresh()
+    End Sub
+
+    Public Sub UpdateStatusText(ByVal StatusText As String)
+        lblProg.Text = StatusText
+        gbStatus.Refresh()
+    End Sub
+
+    Public Sub HideStatus()
+        gbStatus.SendToBack()
+        gbStatus.Visible = False
+    End Sub
+
+    ' The bar wraps to 0 rather than go past its Maximum, since a larger value would throw.
+    Public Sub UpdateProgressBar(ByVal Bar As ProgressBar, ByVal Amount As Integer)
+        If Bar.Value + Amount > Bar.Maximum Then Bar.Value = 0
+        Bar.Value = Bar.Value + Amount
+        Bar.Refresh()
+    End Sub
+
 #Region "Transmit/recieve controls"
     '_____________________________________________________________________________________________
 
@@ -276,6 +303,35 @@ Partial Public Class frmMain
 
         Me.Close()
 
+    End Sub
+
+    Private Sub SaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFile.Click
+        SaveCFG()
+    End Sub
+
+    Private Sub Open4Disp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open4Disp.Click
+        LoadFromFile()
+    End Sub
+
+    Private Sub ReadRadioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadRadioToolStripMenuItem.Click, cmdReadRadio.Click
+        ReadRadio()
+    End Sub
+
+    Private Sub cmdCommitROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCommitROM.Click
+        CommitROM()
+    End Sub
+
+    ' The Terminal group takes the place of the tabs while Timer1 shows what the radio sends;
+    ' choosing the item again puts the tabs back.
+    Private Sub TerminalModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TerminalModeToolStripMenuItem.Click
+        If Timer1.Enabled Then
+            Timer1.Stop()
+            gbterminal.SendToBack()
+        Else
+            gbterminal.BringToFront()
+            rtbTerminal.Focus()
+            Timer1.Start()
+        End If
     End Sub
 
     Private Sub cmdMonitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMonitor.Click

@@ -485,4 +485,28 @@ Partial Public Class frmMain
             Next i
         End With
     End Sub
+
+    ' The mode buttons of the Frequency tab. The channel is the last character of the name.
+    Private Sub rbNXDNbwSCH_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbNXDNbwSCH1.CheckedChanged, rbNXDNbwSCH2.CheckedChanged, rbNXDNbwSCH3.CheckedChanged, rbNXDNbwSCH4.CheckedChanged, rbNXDNbwSCH5.CheckedChanged, rbNXDNbwSCH6.CheckedChanged, rbNXDNbwSCH7.CheckedChanged, rbNXDNbwSCH8.CheckedChanged
+        If sender.Checked Then UpdateChanBandWidth(sender, Asc("S"))
+    End Sub
+
+    Private Sub rbNXDNbwNCH_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbNXDNbwNCH1.CheckedChanged, rbNXDNbwNCH2.CheckedChanged, rbNXDNbwNCH3.CheckedChanged, rbNXDNbwNCH4.CheckedChanged, rbNXDNbwNCH5.CheckedChanged, rbNXDNbwNCH6.CheckedChanged, rbNXDNbwNCH7.CheckedChanged, rbNXDNbwNCH8.CheckedChanged
+        If sender.Checked Then UpdateChanBandWidth(sender, Asc("N"))
+    End Sub
+
+    Private Sub rbANALOGCH1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbANALOGCH1.CheckedChanged, rbANALOGCH2.CheckedChanged, rbANALOGCH3.CheckedChanged, rbANALOGCH4.CheckedChanged, rbANALOGCH5.CheckedChanged, rbANALOGCH6.CheckedChanged, rbANALOGCH7.CheckedChanged, rbANALOGCH8.CheckedChanged
+        If sender.Checked Then UpdateChanBandWidth(sender, Asc("A"))
+    End Sub
+
+    Private Sub UpdateChanBandWidth(ByVal sender As Object, ByVal BandWidth As Byte)
+        Dim ch As Integer = Val(Microsoft.VisualBasic.Right(sender.Name, 1)) - 1
+
+        currAlignmentData.ChanBandWidth(ch, 0) = BandWidth
+        If LoadingFormData Or Reading Then Exit Sub
+        Cursor = Cursors.WaitCursor
+        SendCmd("*02" & formattedHexint(Plus_EEChanStart + ch * SZ_CHANNEL_STRUCT + Plus_EE_ChanBandWidthOffset, 4) & formattedHex(BandWidth, 2) & vbCr, 10, 1)
+        ChangesMade = ChangesMade Or 2048
+        Cursor = Cursors.Default
+    End Sub
 End Class
