@@ -371,11 +371,12 @@ endoferr:
         AFreqHigh = Chr(inbuf(7430)) & Chr(inbuf(7431)) & Chr(inbuf(7432))
         If Mid(AFreqHigh, 4) = "" Then RadioData.ReadOnlys.RADFRQH = Mid(AFreqHigh, 1, 3) Else RadioData.ReadOnlys.RADFRQH = Mid(AFreqHigh, 1, 3) & "." & Mid(AFreqHigh, 4)
 
-        ' The year is two ASCII digits at 7474 to 7475 with "/20" in front, and the week digits
-        ' come from 7472 to 7473. The save does not touch 7472 to 7475 or the serial bytes, so
-        ' they go back as read.
-        RadioData.ReadOnlys.DOMYR = "/20" & Chr(inbuf(7474)) & Chr(inbuf(7475))
-        RadioData.ReadOnlys.DOMWK = Chr(inbuf(7472)) & Chr(inbuf(7473))
+        ' The year is two ASCII digits at 7472 to 7473 (Plus_s8aManYr) with "/20" in front, and
+        ' the week digits come from 7474 to 7475 (Plus_s8aManWk), where btnProgDateOfMan_Click
+        ' writes them. The save does not touch 7472 to 7475 or the serial bytes, so they go back
+        ' as read.
+        RadioData.ReadOnlys.DOMYR = "/20" & Chr(inbuf(7472)) & Chr(inbuf(7473))
+        RadioData.ReadOnlys.DOMWK = Chr(inbuf(7474)) & Chr(inbuf(7475))
 
         On Error GoTo DataError
         currAlignmentData.ABALL = inbuf(7435) * 256 + inbuf(7434)

@@ -78,7 +78,7 @@ Partial Public Class frmMain
         SendCmd(("*29" + formattedString(da, 4) + Chr(13)), 40, 1)
         ' The reply is copied to Echo2 before the SendCmd20 calls below, because SortDev parses
         ' Echo2 afterwards.
-        Echo2 = Me.Echo
+        Echo2 = Echo
         j = 0
         Do While (j <= 7)
             If (AlignBandWidth = 2) Then
@@ -263,7 +263,7 @@ Partial Public Class frmMain
             c = (c + &H100)
         End If
         SendCmd(("*27" + formattedString(c, 4) + Chr(13)), 40, 1)
-        Echo2 = Me.Echo
+        Echo2 = Echo
         bm = 0
         Do While (bm <= 7)
             If (AlignBandWidth = 2) Then
@@ -391,7 +391,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub UpdateAbalH()
         SendCmd(("*26" + formattedString(rtbABALH.Text, 3) + Chr(13)), 40, 1)
-        Echo2 = Me.Echo
+        Echo2 = Echo
         Dim ask As Integer = 0
         Dim hb As Integer = 7
         If (ask <= hb) Then
@@ -461,7 +461,7 @@ Partial Public Class frmMain
 
     Private Sub UpdateAbalL()
         SendCmd(("*24" + formattedString(rtbABALL.Text, 3) + Chr(13)), 40, 1)
-        Echo2 = Me.Echo
+        Echo2 = Echo
         Dim ask As Integer = 0
         Dim hb As Integer = 7
         If (ask <= hb) Then

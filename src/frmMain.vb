@@ -43,7 +43,6 @@ Partial Public Class frmMain
     Public sData As String 'global data buffer
     Public buffer As String 'global buffer to write to terminal
     Public FileName As String 'For Open and Save routines
-    Public Echo As String 'used to overcome Terminal Window echo of program
     ''' <summary>
     ''' This field hides System.IO.Path inside the class. An unqualified Path.Combine or
     ''' Path.GetFileName binds to this String and fails to compile, so the library class has to be
