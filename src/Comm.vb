@@ -3,10 +3,10 @@ Module Comm
     ''' <summary>
     ''' Builds the image to send back. It starts from a full copy of inBuf and then overwrites only
     ''' the fields below, so every byte not named here goes back exactly as it was read. It returns
-    ''' the text "True" only when no section raised an error. Otherwise it returns "False", and the
-    ''' section names are collected in SaveDataErrorCheck.
+    ''' True only when no section raised an error. Otherwise it returns False, and the section
+    ''' names are collected in SaveDataErrorCheck.
     ''' </summary>
-    Function RadioDataToOutbuf(RadioData As types.t_Radio, RadioType As Byte, ModelName As String, fwrev As Single, MemMapId As Integer) As String
+    Function RadioDataToOutbuf(RadioData As types.t_Radio, RadioType As Byte, ModelName As String, fwrev As Single, MemMapId As Integer) As Boolean
         Dim tstr As String    'String used to save module number in EEPROM
         Dim i, stindex As Integer
         Dim x, y As Integer

@@ -108,7 +108,7 @@ Module Print_Renamed
         ' ArgumentException for a negative count.
         PBox.Text = ""
         'Fill the PBox paragraph With pertinent data
-        PBox.AppendText("RALREDOR MODEL: " & ModelDescription & Space(CHtextwidth - Len("RALREDOR MODEL: " & ModelDescription & Today & "   " & TimeOfDay)) & Today & "   " & TimeOfDay & vbCrLf)
+        PBox.AppendText("RALREDOR MODEL: " & Model & Space(CHtextwidth - Len("RALREDOR MODEL: " & Model & Today & "   " & TimeOfDay)) & Today & "   " & TimeOfDay & vbCrLf)
         lines += 1
         PBox.AppendText(vbCrLf) 'start
         lines += 1
@@ -1130,20 +1130,20 @@ Module Print_Renamed
                 End If
                 TxText = PadwithSpaces("TX RAN", CShort(12)) & RadioData.NXDNPrefs.TXRAN(ChNmbr).ToString                ' RAN&Groupcall ID
                 TxText = PadwithSpaces(TxText, CShort(30)) & "Call Type"
-                TxText = PadwithSpaces(TxText, CShort(43)) & frmMain.cmbTXCallType_3.Text
+                TxText = PadwithSpaces(TxText, CShort(43)) & frmMain.cmbTXCallType_8.Text
                 TxText = PadwithSpaces(TxText, CShort(60)) & "Destination ID"
                 TxText = PadwithSpaces(TxText, CShort(83)) & ChTxCallID & vbCrLf
 
-                If frmMain.cmbSQType_3.SelectedIndex = 0 Then
+                If frmMain.cmbSQType_8.SelectedIndex = 0 Then
                     ChRxCallID = "N/A"
                     ChRxRAN = "N/A"
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 1 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 1 Then
                     ChRxCallID = RadioData.NXDNPrefs.RXRAN(ChNmbr).ToString
                     ChRxRAN = "N/A"
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 2 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 2 Then
                     ChRxCallID = "N/A"
                     ChRxRAN = RadioData.NXDNPrefs.RXGroupVoice(ChNmbr).ToString
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 3 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 3 Then
                     ChRxCallID = RadioData.NXDNPrefs.RXRAN(ChNmbr).ToString
                     ChRxRAN = RadioData.NXDNPrefs.RXGroupVoice(ChNmbr).ToString
                 Else
@@ -1151,7 +1151,7 @@ Module Print_Renamed
                     ChRxRAN = ""
                 End If
 
-                ChTXtext = PadwithSpaces("Squelch Type", CShort(12)) & frmMain.cmbSQType_3.Text
+                ChTXtext = PadwithSpaces("Squelch Type", CShort(12)) & frmMain.cmbSQType_8.Text
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(30)) & "RX RAN"
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(43)) & ChRxCallID
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(60)) & "RX Group ID"
@@ -1169,26 +1169,26 @@ Module Print_Renamed
                 End If
                 TxText = PadwithSpaces("TX RAN", CShort(12)) & RadioData.NXDNPrefs.TXRAN(ChNmbr).ToString                ' RAN&Groupcall ID
                 TxText = PadwithSpaces(TxText, CShort(30)) & "Call Type"
-                TxText = PadwithSpaces(TxText, CShort(43)) & frmMain.cmbTXCallType_3.Text
+                TxText = PadwithSpaces(TxText, CShort(43)) & frmMain.cmbTXCallType_8.Text
                 TxText = PadwithSpaces(TxText, CShort(60)) & "Destination ID"
                 TxText = PadwithSpaces(TxText, CShort(83)) & ChTxCallID & vbCrLf
-                If frmMain.cmbSQType_3.SelectedIndex = 0 Then
+                If frmMain.cmbSQType_8.SelectedIndex = 0 Then
                     ChRxCallID = "N/A"
                     ChRxRAN = "N/A"
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 1 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 1 Then
                     ChRxCallID = RadioData.NXDNPrefs.RXRAN(ChNmbr).ToString
                     ChRxRAN = "N/A"
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 2 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 2 Then
                     ChRxCallID = "N/A"
                     ChRxRAN = RadioData.NXDNPrefs.RXGroupVoice(ChNmbr).ToString
-                ElseIf frmMain.cmbSQType_3.SelectedIndex = 3 Then
+                ElseIf frmMain.cmbSQType_8.SelectedIndex = 3 Then
                     ChRxCallID = RadioData.NXDNPrefs.RXRAN(ChNmbr).ToString
                     ChRxRAN = RadioData.NXDNPrefs.RXGroupVoice(ChNmbr).ToString
                 Else
                     ChRxCallID = ""
                     ChRxRAN = ""
                 End If
-                ChTXtext = PadwithSpaces("Squelch Type", CShort(12)) & frmMain.cmbSQType_3.Text
+                ChTXtext = PadwithSpaces("Squelch Type", CShort(12)) & frmMain.cmbSQType_8.Text
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(30)) & "RX RAN"
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(43)) & ChRxCallID
                 ChTXtext = PadwithSpaces(ChTXtext, CShort(60)) & "RX Group ID"
@@ -1201,9 +1201,9 @@ Module Print_Renamed
                 sText = "" : TxText = "" : ChTXtext = "" : ChRxtext = ""
         End Select
         'ChTxFreq & ChTxPWR & ChBCL & ChLVL
-        ChnTX = PadwithSpaces("TX Frequency", CShort(12)) & frmMain.rtbTXFreq_3.Text & " Mhz"
+        ChnTX = PadwithSpaces("TX Frequency", CShort(12)) & frmMain.rtbTXFreq_8.Text & " Mhz"
         ChnTX = PadwithSpaces(ChnTX, CShort(30)) & "RX Frequency"
-        ChnTX = PadwithSpaces(ChnTX, CShort(43)) & frmMain.rtbRXFreq_3.Text & " Mhz"
+        ChnTX = PadwithSpaces(ChnTX, CShort(43)) & frmMain.rtbRXFreq_8.Text & " Mhz"
         ChnTX = PadwithSpaces(ChnTX, CShort(60)) & "Bandwidth"
         ChnTX = PadwithSpaces(ChnTX, CShort(70)) & sText & vbCrLf 'bandwidth
         PBox.AppendText(ChnTX)
@@ -1252,7 +1252,7 @@ Module Print_Renamed
         ' This is the second-block header, right-aligned like the first but now with the serial
         ' number. The model, serial, date and time together must stay shorter than CHtextwidth, or
         ' Space raises an error.
-        PBox.AppendText("RALREDOR MODEL: " & ModelDescription & ChnTX & Space(CHtextwidth - Len("RALREDOR MODEL: " & ModelDescription & ChnTX & Today & "   " & TimeOfDay)) & Today & "   " & TimeOfDay & vbCrLf)
+        PBox.AppendText("RALREDOR MODEL: " & Model & ChnTX & Space(CHtextwidth - Len("RALREDOR MODEL: " & Model & ChnTX & Today & "   " & TimeOfDay)) & Today & "   " & TimeOfDay & vbCrLf)
         lines += 1
         PBox.AppendText(vbCrLf)
         lines += 1

@@ -232,18 +232,28 @@ Partial Public Class frmMain
         If types.RadioData.ANALOGPrefs.bt300HzHPF(1) = 0 Then chk300HzHPF_CH2.CheckState = CheckState.Unchecked Else chk300HzHPF_CH2.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.bt300HzHPF(2) = 0 Then chk300HzHPF_CH3.CheckState = CheckState.Unchecked Else chk300HzHPF_CH3.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.bt300HzHPF(3) = 0 Then chk300HzHPF_CH4.CheckState = CheckState.Unchecked Else chk300HzHPF_CH4.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.bt300HzHPF(4) = 0 Then chk300HzHPF_CH5.CheckState = CheckState.Unchecked Else chk300HzHPF_CH5.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.bt300HzHPF(5) = 0 Then chk300HzHPF_CH6.CheckState = CheckState.Unchecked Else chk300HzHPF_CH6.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.bt300HzHPF(6) = 0 Then chk300HzHPF_CH7.CheckState = CheckState.Unchecked Else chk300HzHPF_CH7.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.bt300HzHPF(7) = 0 Then chk300HzHPF_CH8.CheckState = CheckState.Unchecked Else chk300HzHPF_CH8.CheckState = CheckState.Checked
 
-        ' The receive filter, transmit filter and clear-to-talk arrays are each read only at
-        ' indexes 0 to 3, one per checkbox CH1 to CH4.
         If types.RadioData.ANALOGPrefs.btTx300HzHPF(0) = 0 Then chkTx300HzHPF_CH1.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH1.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTx300HzHPF(1) = 0 Then chkTx300HzHPF_CH2.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH2.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTx300HzHPF(2) = 0 Then chkTx300HzHPF_CH3.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH3.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTx300HzHPF(3) = 0 Then chkTx300HzHPF_CH4.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH4.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTx300HzHPF(4) = 0 Then chkTx300HzHPF_CH5.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH5.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTx300HzHPF(5) = 0 Then chkTx300HzHPF_CH6.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH6.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTx300HzHPF(6) = 0 Then chkTx300HzHPF_CH7.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH7.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTx300HzHPF(7) = 0 Then chkTx300HzHPF_CH8.CheckState = CheckState.Unchecked Else chkTx300HzHPF_CH8.CheckState = CheckState.Checked
 
         If types.RadioData.ANALOGPrefs.btTxCTT(0) = 0 Then chkTxClearToTalkEnaCH1.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH1.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTxCTT(1) = 0 Then chkTxClearToTalkEnaCH2.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH2.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTxCTT(2) = 0 Then chkTxClearToTalkEnaCH3.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH3.CheckState = CheckState.Checked
         If types.RadioData.ANALOGPrefs.btTxCTT(3) = 0 Then chkTxClearToTalkEnaCH4.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH4.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTxCTT(4) = 0 Then chkTxClearToTalkEnaCH5.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH5.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTxCTT(5) = 0 Then chkTxClearToTalkEnaCH6.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH6.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTxCTT(6) = 0 Then chkTxClearToTalkEnaCH7.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH7.CheckState = CheckState.Checked
+        If types.RadioData.ANALOGPrefs.btTxCTT(7) = 0 Then chkTxClearToTalkEnaCH8.CheckState = CheckState.Unchecked Else chkTxClearToTalkEnaCH8.CheckState = CheckState.Checked
 
         ' Busy-channel lockout is read at indexes 0 to 7, so btTxBCL must hold at least eight
         ' elements. A shorter array throws IndexOutOfRangeException partway through, leaving the

@@ -23,7 +23,7 @@ Partial Public Class frmMain
             ' 13, so both tables must hold at least 14 entries.
             For I = PwrTblPwrLvlIndex To 12
                 PwrTblPwrLvl(I) = PwrTblPwrLvl(I + 1)
-                For J = 0 To 3
+                For J = 0 To 4
                     PwrTblPot(J, I) = PwrTblPot(J, I + 1)
                 Next
             Next

@@ -425,11 +425,11 @@ Partial Public Class frmMain
             currAlignmentData.PWRL(i, 1) = hex2num(Mid(formattedHexint(CInt(Val(rtbCOMNLOPWR.Text) * 100), 4), 1, 2))
         Next
 
-        ' Example: 10.0 gives temp 1000, so COMNLOPWR(1) = 3 and COMNLOPWR(0) = 232 (3 * 256 + 232
+        ' Example: 10.0 gives temp 1000, so COMNLOPWR(0) = 3 and COMNLOPWR(1) = 232 (3 * 256 + 232
         ' = 1000).
         Dim temp As Integer = 100 * CDbl(Val(rtbCOMNLOPWR.Text))
-        currAlignmentData.COMNLOPWR(1) = Int(temp / 256)
-        currAlignmentData.COMNLOPWR(0) = temp And &HFF
+        currAlignmentData.COMNLOPWR(0) = Int(temp / 256)
+        currAlignmentData.COMNLOPWR(1) = temp And &HFF
 
     End Sub
 

@@ -306,10 +306,10 @@ Partial Public Class frmMain
         ' Update internal EEPROM array to hold new data
         outVal = CInt((CDbl(65536) + (CDbl(rtbHiSq.Text) * 10)))
         For i = 0 To 1
-            ' Both rows of CarDetOnSet get the same two bytes, high byte in column 0 and low byte
+            ' Both rows of CarDetOnSet get the same two bytes, low byte in column 0 and high byte
             ' in column 1; the And 255 drops the 65536 bit when the value is zero or positive.
-            currAlignmentData.CarDetOnSet(i, 0) = Int(outVal / CDbl(256)) And CDbl(255)
-            currAlignmentData.CarDetOnSet(i, 1) = Int(outVal And 255)
+            currAlignmentData.CarDetOnSet(i, 1) = Int(outVal / CDbl(256)) And CDbl(255)
+            currAlignmentData.CarDetOnSet(i, 0) = Int(outVal And 255)
         Next
     End Sub
 
@@ -369,8 +369,8 @@ Partial Public Class frmMain
         outVal = CInt((CDbl(65536) + (CDbl(rtbLoSqSet.Text) * 10)))
         For i = 0 To 1
             ' Both rows of CarDetOffSet are kept identical.
-            currAlignmentData.CarDetOffSet(i, 0) = Int(outVal / CDbl(256)) And CDbl(255)
-            currAlignmentData.CarDetOffSet(i, 1) = Int(outVal And 255)
+            currAlignmentData.CarDetOffSet(i, 1) = Int(outVal / CDbl(256)) And CDbl(255)
+            currAlignmentData.CarDetOffSet(i, 0) = Int(outVal And 255)
         Next
 
     End Sub

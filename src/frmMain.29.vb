@@ -204,9 +204,9 @@ Partial Public Class frmMain
 
         ''EE Flag 2 Byte/Word
         Dim Word As String
-        ' Here 7384 is the high byte, but in the next word the high byte is 7387. The number goes
-        ' out as decimal text, so 0x12, 0x34 gives "4660".
-        Word = outBuf(7384) * 256 + outBuf(7385)
+        ' The high bytes are 7385 and 7387. The number goes out as decimal text, so 0x12, 0x34
+        ' gives "4660".
+        Word = outBuf(7385) * 256 + outBuf(7384)
         If Not (SendCmd("*41" & Word & Chr(13), 1, 1)) Then
         End If
         UpdateProgressBar(ProgressBar1, ProgBar1Num)
@@ -392,8 +392,8 @@ AAError:
         Next
 
         ''Read 8282 CTCSS/DCS
-        tmpString = formattedHex(outBuf(8283), 2) & formattedHex(outBuf(8282), 2)
-        ' Byte 8283 is placed ahead of 8282 in the data.
+        ' Low byte first, as the image holds it.
+        tmpString = formattedHex(outBuf(8282), 2) & formattedHex(outBuf(8283), 2)
         SendCmd("*02" & formattedHexint(8282, 4) & tmpString & Chr(13), 1, 1)
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
@@ -410,7 +410,7 @@ AAError:
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
         Next
-        tmpString = formattedHex(outBuf(8281), 2) & formattedHex(outBuf(8280), 2)
+        tmpString = formattedHex(outBuf(8280), 2) & formattedHex(outBuf(8281), 2)
         SendCmd("*02" & formattedHexint(8280, 4) & tmpString & Chr(13), 1, 1)
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()

@@ -541,8 +541,8 @@ Partial Public Class frmMain
         For idx = 0 To 3
             ' The same values are stored in all four rows 0 to 3 of AuxInGNArray.
             currAlignmentData.AuxInGNArray(idx, 3) = CByte(i)
-            currAlignmentData.AuxInGNArray(idx, 1) = CByte(Val((rtbNXDNGain.Text)))
-            currAlignmentData.AuxInGNArray(idx, 0) = CByte(Val(rtbAnalogGain.Text))
+            currAlignmentData.AuxInGNArray(idx, 0) = CByte(Val((rtbNXDNGain.Text)))
+            currAlignmentData.AuxInGNArray(idx, 1) = CByte(Val(rtbAnalogGain.Text))
         Next idx
     End Sub
 

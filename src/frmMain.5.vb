@@ -253,7 +253,7 @@ Partial Public Class frmMain
       Dim checksum As Byte = 0
       Dim count As Integer = 0
       FileName = UCase(File_name)
-      Dim sr As StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
+      Dim sr As StreamReader = My.Computer.FileSystem.OpenTextFileReader(File_name)
       Dim lineindex As Integer = 1
       ' The name is uppercased first, so the extension check ignores case. Any other extension
       ' leaves only the &HFF fill. Record types other than S2 and S3 are ignored.

@@ -131,7 +131,7 @@ Partial Public Class frmMain
                 Else
                     FileName = fWareName
                 End If
-                Path = Strings.Left(FileName, InStrRev(FileName, "\") - 1)
+                Path = IO.Path.GetDirectoryName(FileName)
                 myTextReader = My.Computer.FileSystem.
                     OpenTextFileReader(FileName)
                 packet = myTextReader.ReadLine

@@ -10,8 +10,9 @@ caller waits for, in the layout its caller parses.
 It makes a pseudo-terminal, links it as FOLDER/COM3 (Mono opens port "COM3" as a path in the
 working folder), keeps its memory in FOLDER/radio_image.bin (made on first start), the copy
 saved by *50 in FOLDER/radio_backup.bin and the application bytes a firmware upgrade sends in
-FOLDER/radio_firmware.bin. --boot starts it in its boot loader, --rev sets the firmware
-revision that *06 reports. SIGTERM or SIGINT removes the link and ends it.
+FOLDER/radio_firmware.bin; it notes each line it takes in FOLDER/radio_commands.txt. --boot
+starts it in its boot loader, --rev sets the firmware revision that *06 reports. SIGTERM or
+SIGINT removes the link and ends it.
 """
 import os, re, select, signal, struct, sys, time, tty
 
@@ -111,6 +112,8 @@ class Radio:
                 pass
             elif ch == '\r':
                 if self.line:
+                    with open(os.path.join(self.folder, 'radio_commands.txt'), 'a') as f:
+                        f.write(self.line + '\n')
                     out += self.handle(self.line)
                 self.line = None
             elif self.line is not None:
