@@ -47,10 +47,10 @@ Public Class FormJobsTests
     End Sub
 
     ' File > Save EE to File writes the radio's memory; File > Restore EE from File writes a
-    ' changed copy back into the radio and reads it again.
+    ' changed copy back into the radio, power and LED words low byte first, and reads it again.
     <Fact>
     Public Sub SaveAndRestoreEE()
-        Using radio As New Radio("cfg")
+        Using radio As New Radio("cfg", image:=Sub(m) m(7384) = 0)
             Ui.Run(Sub()
                        Ui.ReadRadio()
                        Dim saved = IO.Path.Combine(radio.Folder, "saved.cfg")
@@ -63,6 +63,8 @@ Public Class FormJobsTests
                        Assert.Equal(Hex9("451025000"), lines(2).Substring(at, 18))
 
                        lines(2) = lines(2).Remove(at, 18).Insert(at, Hex9("455500000"))
+                       lines(2) = lines(2).Remove(7384 * 2, 4).Insert(7384 * 2, "0100")
+                       lines(2) = lines(2).Remove(8280 * 2, 8).Insert(8280 * 2, "EE02E204")
                        Dim changed = IO.Path.Combine(radio.Folder, "changed.cfg")
                        File.WriteAllLines(changed, lines)
                        Using d As New Dialogs(Dialogs.File(changed))
@@ -71,6 +73,8 @@ Public Class FormJobsTests
                        End Using
                        Assert.Equal("455500000", Encoding.ASCII.GetString(radio.Image(), Channel3, 9))
                        Assert.Equal("455.500000", Main.rtbTXFreq_3.Text)
+                       Assert.Equal({1, 0}, radio.Image().Skip(7384).Take(2).Select(Function(b) CInt(b)))
+                       Assert.Equal({&HEE, 2, &HE2, 4}, radio.Image().Skip(8280).Take(4).Select(Function(b) CInt(b)))
                    End Sub, 400)
         End Using
     End Sub

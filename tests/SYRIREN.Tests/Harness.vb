@@ -6,46 +6,61 @@ Imports SYRIREN
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs a test on its own STA thread, as the program runs on its UI thread. Each thread has its
-''' own default forms (frmMain, diaProgCfg ...), so every test starts with a new frmMain.
+''' Runs each test on one STA thread, as the program runs on its UI thread: the modules' own
+''' controls (the print dialogs, PBox) belong to that thread. Each test starts with new forms.
 ''' </summary>
 Module Ui
     Public Root As String = Environment.GetEnvironmentVariable("SYRIREN_ROOT")
-
-    ''' <summary>This thread's frmMain, the instance the program's modules reach as frmMain.</summary>
-    Public ReadOnly Property Main As frmMain
-        Get
-            Return SYRIREN.My.MyProject.Forms.frmMain
-        End Get
-    End Property
+    Private UiThread As Thread
+    Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
 
     Public Sub Run(body As Action, Optional seconds As Integer = 240)
         Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
         ' What a new start of the program has, where an earlier test left it otherwise.
         Splash = True
         Reading = False
         LoadingFormData = True
         ChangesMade = 0
         alignwarn = True
-        Dim worker As New Thread(Sub()
-                                     Try
-                                         body()
-                                     Catch ex As Exception
-                                         failure = ex
-                                     Finally
-                                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                             f.Dispose()
-                                         Next
-                                     End Try
-                                 End Sub)
-        worker.SetApartmentState(ApartmentState.STA)
-        worker.Start()
-        If Not worker.Join(seconds * 1000) Then
-            worker.Abort()
+        If UiThread Is Nothing OrElse Not UiThread.IsAlive Then
+            UiThread = New Thread(Sub()
+                                      For Each item In Work.GetConsumingEnumerable()
+                                          item()
+                                      Next
+                                  End Sub)
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.IsBackground = True
+            UiThread.Start()
+        End If
+        Work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         With SYRIREN.My.MyProject.Forms
+                             .frmMain = Nothing
+                             .diaProgCfg = Nothing
+                             .diaNormExit = Nothing
+                             .DiaEnterKeyData = Nothing
+                         End With
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(seconds * 1000) Then
+            UiThread.Abort()
             Throw New TimeoutException("the test did not end within " & seconds & " s")
         End If
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    ''' <summary>The UI thread's frmMain, the instance the program's modules reach as frmMain.</summary>
+    Public ReadOnly Property Main As frmMain
+        Get
+            Return SYRIREN.My.MyProject.Forms.frmMain
+        End Get
+    End Property
 
     ''' <summary>
     ''' Starts frmMain, picks COM 3 in Programmer Configuration and presses Read Radio on the
@@ -84,6 +99,11 @@ Module Ui
         For Each c As Char In keys
             raise.Invoke(box, New Object() {New KeyPressEventArgs(c)})
         Next
+    End Sub
+
+    ''' <summary>Clicks a control as the mouse does; a check box changes its check first.</summary>
+    Public Sub Click(box As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
     End Sub
 
     ''' <summary>Raises the control's Enter event, as moving the focus into it does.</summary>
