@@ -52,6 +52,28 @@ Public Class FirmwareTests
         End Using
     End Sub
 
+    ' A radio that answers from its boot loader is offered the upgrade during Read Radio; the
+    ' read then goes on with the new application.
+    <Fact>
+    Public Sub ReadRadioUpgradesARadioInItsBootLoader()
+        Using radio As New Radio("bootloader", "--boot")
+            Ui.Run(Sub()
+                       Dim file = S19(radio.Folder, Enumerable.Range(0, 128).Select(Function(i) CByte(255 - i)).ToArray())
+                       Main.Show()
+                       Using d As New Dialogs(AddressOf Ui.PickCom3)
+                           Main.cmdProgCfg.PerformClick()
+                       End Using
+                       Using d As New Dialogs(Dialogs.Click("Yes"), Dialogs.File(file), Dialogs.Click("OK"))
+                           Main.cmdProgRadio.PerformClick()
+                           Assert.StartsWith("Upgrade Successful!", d.Seen.Last())
+                       End Using
+                       Assert.Equal(132, IO.File.ReadAllBytes(IO.Path.Combine(radio.Folder, "radio_firmware.bin")).Length)
+                       Assert.Equal("Model: DTX-NXDN-360-GBN9D-NXDN", Main.lblModel.Text)
+                       Assert.Equal("451.000000", Main.rtbTXFreq_1.Text)
+                   End Sub)
+        End Using
+    End Sub
+
     ' A record whose checksum does not add up stops the image before anything is written.
     <Fact>
     Public Sub BadChecksumIsRefused()
