@@ -202,10 +202,6 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' CRC-32 over exactly 32 bytes of Key_image, table driven, starting from all ones and inverted
-    ''' at the end.
-    ''' </summary>
-    ''' <summary>
     ''' Fills crc32Table with the reflected CRC-32 table of polynomial &amp;HEDB88320.
     ''' </summary>
     Public Sub CRC32Initialize()
@@ -220,6 +216,10 @@ Partial Public Class frmMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' CRC-32 over exactly 32 bytes of Key_image, table driven, starting from all ones and inverted
+    ''' at the end.
+    ''' </summary>
     Public Sub Calc_Crc32_for_Key()
         Dim crc32Temp As Long '32-bit temporary holding
         Dim crc32TempByte As Long 'byte from the string, to be pulled
