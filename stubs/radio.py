@@ -125,7 +125,7 @@ class Radio:
             return self.record(line)
         try:
             reply = self.command(line[1:3], line[3:])
-        except (ValueError, IndexError, struct.error):
+        except (ValueError, IndexError, KeyError, struct.error):
             reply = None
         return reply if reply is not None else self.ack(line, 1)
 
