@@ -390,6 +390,7 @@ Partial Class frmMain
         Me.tlpFrequency_1.TabIndex = 144
         'flpBandwidthCH1
         Me.flpBandwidthCH1.AutoSize = True
+        Me.flpBandwidthCH1.WrapContents = False
         Me.flpBandwidthCH1.Controls.Add(Me.rbNXDNbwSCH1)
         Me.flpBandwidthCH1.Controls.Add(Me.rbNXDNbwNCH1)
         Me.flpBandwidthCH1.Controls.Add(Me.rbANALOGCH1)
@@ -426,6 +427,7 @@ Partial Class frmMain
         Me.rbANALOGCH1.UseVisualStyleBackColor = True
         'flpBandwidthCH2
         Me.flpBandwidthCH2.AutoSize = True
+        Me.flpBandwidthCH2.WrapContents = False
         Me.flpBandwidthCH2.Controls.Add(Me.rbNXDNbwSCH2)
         Me.flpBandwidthCH2.Controls.Add(Me.rbNXDNbwNCH2)
         Me.flpBandwidthCH2.Controls.Add(Me.rbANALOGCH2)
@@ -616,6 +618,7 @@ Partial Class frmMain
         Me.rtbRXFreq_8.Text = ""
         'flpBandwidthCH8
         Me.flpBandwidthCH8.AutoSize = True
+        Me.flpBandwidthCH8.WrapContents = False
         Me.flpBandwidthCH8.Controls.Add(Me.rbNXDNbwSCH8)
         Me.flpBandwidthCH8.Controls.Add(Me.rbNXDNbwNCH8)
         Me.flpBandwidthCH8.Controls.Add(Me.rbANALOGCH8)

@@ -90,6 +90,7 @@ Partial Class frmMain
         'flpBandwidthCH7
         '
         Me.flpBandwidthCH7.AutoSize = True
+        Me.flpBandwidthCH7.WrapContents = False
         Me.flpBandwidthCH7.Controls.Add(Me.rbNXDNbwSCH7)
         Me.flpBandwidthCH7.Controls.Add(Me.rbNXDNbwNCH7)
         Me.flpBandwidthCH7.Controls.Add(Me.rbANALOGCH7)
@@ -155,6 +156,7 @@ Partial Class frmMain
         'flpBandwidthCH6
         '
         Me.flpBandwidthCH6.AutoSize = True
+        Me.flpBandwidthCH6.WrapContents = False
         Me.flpBandwidthCH6.Controls.Add(Me.rbNXDNbwSCH6)
         Me.flpBandwidthCH6.Controls.Add(Me.rbNXDNbwNCH6)
         Me.flpBandwidthCH6.Controls.Add(Me.rbANALOGCH6)
@@ -197,6 +199,7 @@ Partial Class frmMain
         'flpBandwidthCH5
         '
         Me.flpBandwidthCH5.AutoSize = True
+        Me.flpBandwidthCH5.WrapContents = False
         Me.flpBandwidthCH5.Controls.Add(Me.rbNXDNbwSCH5)
         Me.flpBandwidthCH5.Controls.Add(Me.rbNXDNbwNCH5)
         Me.flpBandwidthCH5.Controls.Add(Me.rbANALOGCH5)
@@ -286,6 +289,7 @@ Partial Class frmMain
         'flpBandwidthCH4
         '
         Me.flpBandwidthCH4.AutoSize = True
+        Me.flpBandwidthCH4.WrapContents = False
         Me.flpBandwidthCH4.Controls.Add(Me.rbNXDNbwSCH4)
         Me.flpBandwidthCH4.Controls.Add(Me.rbNXDNbwNCH4)
         Me.flpBandwidthCH4.Controls.Add(Me.rbANALOGCH4)
@@ -376,6 +380,7 @@ Partial Class frmMain
         'flpBandwidthCH3
         '
         Me.flpBandwidthCH3.AutoSize = True
+        Me.flpBandwidthCH3.WrapContents = False
         Me.flpBandwidthCH3.Controls.Add(Me.rbNXDNbwSCH3)
         Me.flpBandwidthCH3.Controls.Add(Me.rbNXDNbwNCH3)
         Me.flpBandwidthCH3.Controls.Add(Me.rbANALOGCH3)

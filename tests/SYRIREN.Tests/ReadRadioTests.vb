@@ -23,4 +23,20 @@ Public Class ReadRadioTests
                    End Using
                End Sub)
     End Sub
+
+    ' Every channel's row shows on the Frequency tab: channel 3's below the table of channels
+    ' 1 and 2, channel 8's inside the tab page.
+    <Fact>
+    Public Sub FrequencyTabShowsEveryRow()
+        Using radio As New Radio("rows")
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Main.tcMain.SelectedTab = Main.tpFrequency
+                       Ui.Pump(300)
+                       Dim onPage = Function(box As Control) Main.tpFrequency.RectangleToClient(box.RectangleToScreen(box.ClientRectangle))
+                       Assert.True(onPage(Main.rtbTXFreq_3).Top >= Main.tlpFrequency_1.Bottom, "channel 3's row lies under channels 1 and 2")
+                       Assert.True(Main.tpFrequency.ClientRectangle.Contains(onPage(Main.rtbTXFreq_8)), "channel 8's row lies outside the tab")
+                   End Sub)
+        End Using
+    End Sub
 End Class
