@@ -60,6 +60,7 @@ Module Print_Renamed
 
             ' Showing the preview renders every page through pdoc_PrintPage, which leaves h at 0
             ' afterwards, so a following print starts at the top.
+            PrintDocument1.PrintController = New StandardPrintController()
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
             MsgBox("An error occurred while trying to load the document for Print Preview. Make sure you currently have access to a printer. A printer must be connected and accessible for Print Preview to work.", _
@@ -1620,6 +1621,7 @@ Module Print_Renamed
         PrintDialog1.Document = PrintDocument1
         ' Print raises PrintPage once per page until HasMorePages is False.
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            PrintDocument1.PrintController = New StandardPrintController()
             PrintDocument1.Print()
         End If
         PrintRadioData = True

@@ -18,15 +18,7 @@ Public Class PrintTests
                            Assert.Single(d.Seen)
                        End Using
                    End Sub)
-            Dim pdf As String = Nothing
-            For i = 1 To 150
-                pdf = If(Directory.Exists(Printed), Directory.GetFiles(Printed).Except(before).FirstOrDefault(), Nothing)
-                If pdf IsNot Nothing Then Exit For
-                Thread.Sleep(200)
-            Next
-            Assert.NotNull(pdf)
-            Thread.Sleep(1000)
-            Dim text = PdfText(pdf)
+            Dim text = PdfText(before)
             Assert.Contains("DTX-NXDN-360-GBN9D-NXDN", text)
             Assert.Contains("0000012345", text)
             For ch = 1 To 8
@@ -40,17 +32,28 @@ Public Class PrintTests
         Return System.Text.RegularExpressions.Regex.Replace(text, "\s+", " ")
     End Function
 
-    Private Shared Function PdfText(pdf As String) As String
+    ''' <summary>The text of the first PDF that the printer writes beside those there before.</summary>
+    Private Shared Function PdfText(before As String()) As String
+        Dim pdf As String = Nothing
+        For i = 1 To 150
+            pdf = If(Directory.Exists(Printed), Directory.GetFiles(Printed).Except(before).FirstOrDefault(), Nothing)
+            If pdf IsNot Nothing Then Exit For
+            Thread.Sleep(200)
+        Next
+        Assert.NotNull(pdf)
+        Thread.Sleep(1000)
         Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim text = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         Return text
     End Function
 
-    ' File > Print Preview lays out the same report and shows it.
+    ' File > Print Preview lays out the same report and shows it; File > Print after it still
+    ' prints the report.
     <Fact>
     Public Sub PrintPreviewShowsTheReport()
         Using radio As New Radio("preview")
+            Dim before = If(Directory.Exists(Printed), Directory.GetFiles(Printed), New String() {})
             Ui.Run(Sub()
                        Ui.ReadRadio()
                        Using d As New Dialogs(Sub(f) f.Close())
@@ -58,7 +61,13 @@ Public Class PrintTests
                            Assert.Single(d.Seen)
                        End Using
                        Assert.StartsWith("RALREDOR MODEL: DTX-NXDN-360-GBN9D-NXDN", PBox.Text)
+                       Using d As New Dialogs(Dialogs.Click("OK"))
+                           Main.Print.PerformClick()
+                       End Using
                    End Sub)
+            Dim text = PdfText(before)
+            Assert.Contains("DTX-NXDN-360-GBN9D-NXDN", text)
+            Assert.Contains("0000012345", text)
         End Using
     End Sub
 End Class
