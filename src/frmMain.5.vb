@@ -242,7 +242,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-   Public Sub Process_Boot_srec(ByVal File_name As String)
+   Public Function Process_Boot_srec(ByVal File_name As String) As Boolean
       Dim i As Integer
       ' Every byte up to address &HFFFFFF is preset to &HFF, the erased-flash value, so gaps
       ' between records read as &HFF. Srec_image must hold at least &H1000000 bytes.
@@ -254,9 +254,10 @@ Partial Public Class frmMain
       Dim count As Integer = 0
       FileName = UCase(File_name)
       Dim sr As StreamReader = My.Computer.FileSystem.OpenTextFileReader(File_name)
-      Dim lineindex As Integer = 1
+      Dim lineindex As Integer = 0
       ' The name is uppercased first, so the extension check ignores case. Any other extension
-      ' leaves only the &HFF fill. Record types other than S2 and S3 are ignored.
+      ' leaves only the &HFF fill and returns False. Record types other than S2 and S3 are
+      ' ignored.
       If Microsoft.VisualBasic.Right(FileName, 4) = "SREC" Or Microsoft.VisualBasic.Right(FileName, 3) = "HEX" Or Microsoft.VisualBasic.Right(FileName, 3) = "S19" Then
          While Not sr.EndOfStream
             Dim currentline As String = sr.ReadLine
@@ -299,12 +300,12 @@ Partial Public Class frmMain
                   ' The checksum byte is the ones' complement of the low byte of the sum, so sum +
                   ' checksum is &HFF. For example, &H3A + &HC5 + 1 = &H100, which masks to 0.
                   checkc = (checkc + number + 1) And &HFF
-                  ' Returning here skips Replace_CRC32 and ProcessFlash, so nothing is flashed.
-                  ' Bytes from earlier lines stay in Srec_image.
+                  ' Returning False here skips Replace_CRC32 and ProcessFlash, and the caller
+                  ' sends nothing. Bytes from earlier lines stay in Srec_image.
                   If checkc <> 0 Then
                      MsgBox("Failed Checksum at line =" & Str(lineindex) & ". Address =0x" & Hex(record_add))
                      sr.Close()
-                     Exit Sub
+                     Exit Function
                   End If
                ElseIf Microsoft.VisualBasic.Mid(currentline, 1, 2) = "S3" Then                 ' [S3]
                   ' The count field covers 4 address bytes, the data and the checksum, so 5 is
@@ -342,7 +343,7 @@ Partial Public Class frmMain
                   If checkc <> 0 Then
                      MsgBox("Failed Checksum at line =" & Str(lineindex) & ". Address =0x" & Hex(record_add))
                      sr.Close()
-                     Exit Sub
+                     Exit Function
                   End If
                End If
             End If
@@ -351,7 +352,8 @@ next_file:
          sr.Close()
          Replace_CRC32()
          ProcessFlash()
+         Process_Boot_srec = True
       End If
-   End Sub
+   End Function
 
 End Class

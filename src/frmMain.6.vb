@@ -140,7 +140,10 @@ Partial Public Class frmMain
                 If packet = "RADIOTYPE=DTXNXDN-460" Then
                     myTextReader.Close()
                     SetStatus("Creat Srec_image.txt.")
-                    Process_Boot_srec(FileName)
+                    If Not Process_Boot_srec(FileName) Then
+                        HideStatus()
+                        Exit Function
+                    End If
                     ' The image built by Process_Boot_srec is read back from Srec_image.txt in the
                     ' folder of the chosen file.
                     FileName = Path & "\Srec_image.txt"

@@ -74,21 +74,25 @@ Public Class FirmwareTests
         End Using
     End Sub
 
-    ' A record whose checksum does not add up stops the image before anything is written.
+    ' Upgrade Firmware with a file that has a record whose checksum does not add up names the
+    ' file's line and sends nothing, not even the image of an earlier upgrade.
     <Fact>
     Public Sub BadChecksumIsRefused()
         Using radio As New Radio("badrecord")
             Ui.Run(Sub()
                        Dim data = Enumerable.Range(0, 96).Select(Function(i) CByte(i)).ToArray()
-                       Dim file = S19(radio.Folder, data, spoil:=1)
-                       Main.Show()
-                       Using d As New Dialogs(Dialogs.Click("OK"))
-                           Main.Process_Boot_srec(file)
-                           Assert.Contains("Failed Checksum at line =", d.Seen.Single())
-                           Assert.EndsWith("Address =0x404020", d.Seen.Single())
+                       Ui.ReadRadio()
+                       Using d As New Dialogs(Dialogs.File(S19(radio.Folder, data)), Dialogs.Click("OK"))
+                           Main.UpgradeFirmwareToolStripMenuItem.PerformClick()
                        End Using
-                       Assert.False(IO.File.Exists(IO.Path.Combine(radio.Folder, "Srec_image.txt")))
+                       Dim flashed = IO.File.ReadAllBytes(IO.Path.Combine(radio.Folder, "radio_firmware.bin"))
+                       radio.Commands()
+                       Using d As New Dialogs(Dialogs.File(S19(radio.Folder, data.Reverse().ToArray(), spoil:=1)), Dialogs.Click("OK"))
+                           Main.UpgradeFirmwareToolStripMenuItem.PerformClick()
+                           Assert.EndsWith(": Failed Checksum at line = 3. Address =0x404020", d.Seen.Last())
+                       End Using
                        Assert.Empty(radio.Commands())
+                       Assert.Equal(flashed, IO.File.ReadAllBytes(IO.Path.Combine(radio.Folder, "radio_firmware.bin")))
                    End Sub)
         End Using
     End Sub
