@@ -190,63 +190,62 @@ Module Comm
 
         ' Each channel's analog flags share one byte, eight bytes apart from 8404 to 8460. The
         ' byte is rebuilt from zero, so bits &H01, &H08 and &H80 are always written as 0 whatever
-        ' the radio held. A flag counts as set only when it equals -1, the numeric value of True;
-        ' a stored 1 leaves its bit clear.
+        ' the radio held. A flag counts as set when it is not 0; the read stores a set flag as 255.
         outBuf(8404) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(0) = -1 Then outBuf(8404) = outBuf(8404) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(0) = -1 Then outBuf(8404) = outBuf(8404) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(0) = -1 Then outBuf(8404) = outBuf(8404) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(0) = -1 Then outBuf(8404) = outBuf(8404) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(0) = -1 Then outBuf(8404) = outBuf(8404) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(0) <> 0 Then outBuf(8404) = outBuf(8404) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(0) <> 0 Then outBuf(8404) = outBuf(8404) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(0) <> 0 Then outBuf(8404) = outBuf(8404) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(0) <> 0 Then outBuf(8404) = outBuf(8404) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(0) <> 0 Then outBuf(8404) = outBuf(8404) Or &H40
 
         outBuf(8412) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(1) = -1 Then outBuf(8412) = outBuf(8412) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(1) = -1 Then outBuf(8412) = outBuf(8412) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(1) = -1 Then outBuf(8412) = outBuf(8412) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(1) = -1 Then outBuf(8412) = outBuf(8412) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(1) = -1 Then outBuf(8412) = outBuf(8412) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(1) <> 0 Then outBuf(8412) = outBuf(8412) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(1) <> 0 Then outBuf(8412) = outBuf(8412) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(1) <> 0 Then outBuf(8412) = outBuf(8412) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(1) <> 0 Then outBuf(8412) = outBuf(8412) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(1) <> 0 Then outBuf(8412) = outBuf(8412) Or &H40
 
         outBuf(8420) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(2) = -1 Then outBuf(8420) = outBuf(8420) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(2) = -1 Then outBuf(8420) = outBuf(8420) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(2) = -1 Then outBuf(8420) = outBuf(8420) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(2) = -1 Then outBuf(8420) = outBuf(8420) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(2) = -1 Then outBuf(8420) = outBuf(8420) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(2) <> 0 Then outBuf(8420) = outBuf(8420) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(2) <> 0 Then outBuf(8420) = outBuf(8420) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(2) <> 0 Then outBuf(8420) = outBuf(8420) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(2) <> 0 Then outBuf(8420) = outBuf(8420) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(2) <> 0 Then outBuf(8420) = outBuf(8420) Or &H40
 
         outBuf(8428) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(3) = -1 Then outBuf(8428) = outBuf(8428) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(3) = -1 Then outBuf(8428) = outBuf(8428) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(3) = -1 Then outBuf(8428) = outBuf(8428) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(3) = -1 Then outBuf(8428) = outBuf(8428) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(3) = -1 Then outBuf(8428) = outBuf(8428) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(3) <> 0 Then outBuf(8428) = outBuf(8428) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(3) <> 0 Then outBuf(8428) = outBuf(8428) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(3) <> 0 Then outBuf(8428) = outBuf(8428) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(3) <> 0 Then outBuf(8428) = outBuf(8428) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(3) <> 0 Then outBuf(8428) = outBuf(8428) Or &H40
 
         outBuf(8436) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(4) = -1 Then outBuf(8436) = outBuf(8436) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(4) = -1 Then outBuf(8436) = outBuf(8436) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(4) = -1 Then outBuf(8436) = outBuf(8436) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(4) = -1 Then outBuf(8436) = outBuf(8436) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(4) = -1 Then outBuf(8436) = outBuf(8436) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(4) <> 0 Then outBuf(8436) = outBuf(8436) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(4) <> 0 Then outBuf(8436) = outBuf(8436) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(4) <> 0 Then outBuf(8436) = outBuf(8436) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(4) <> 0 Then outBuf(8436) = outBuf(8436) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(4) <> 0 Then outBuf(8436) = outBuf(8436) Or &H40
 
         outBuf(8444) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(5) = -1 Then outBuf(8444) = outBuf(8444) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(5) = -1 Then outBuf(8444) = outBuf(8444) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(5) = -1 Then outBuf(8444) = outBuf(8444) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(5) = -1 Then outBuf(8444) = outBuf(8444) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(5) = -1 Then outBuf(8444) = outBuf(8444) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(5) <> 0 Then outBuf(8444) = outBuf(8444) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(5) <> 0 Then outBuf(8444) = outBuf(8444) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(5) <> 0 Then outBuf(8444) = outBuf(8444) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(5) <> 0 Then outBuf(8444) = outBuf(8444) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(5) <> 0 Then outBuf(8444) = outBuf(8444) Or &H40
 
         outBuf(8452) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(6) = -1 Then outBuf(8452) = outBuf(8452) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(6) = -1 Then outBuf(8452) = outBuf(8452) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(6) = -1 Then outBuf(8452) = outBuf(8452) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(6) = -1 Then outBuf(8452) = outBuf(8452) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(6) = -1 Then outBuf(8452) = outBuf(8452) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(6) <> 0 Then outBuf(8452) = outBuf(8452) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(6) <> 0 Then outBuf(8452) = outBuf(8452) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(6) <> 0 Then outBuf(8452) = outBuf(8452) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(6) <> 0 Then outBuf(8452) = outBuf(8452) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(6) <> 0 Then outBuf(8452) = outBuf(8452) Or &H40
 
         outBuf(8460) = 0
-        If RadioData.ANALOGPrefs.btTxCTT(7) = -1 Then outBuf(8460) = outBuf(8460) Or &H2
-        If RadioData.ANALOGPrefs.btTxBCL(7) = -1 Then outBuf(8460) = outBuf(8460) Or &H4
-        If RadioData.ANALOGPrefs.bt300HzHPF(7) = -1 Then outBuf(8460) = outBuf(8460) Or &H10
-        If RadioData.ANALOGPrefs.btTx300HzHPF(7) = -1 Then outBuf(8460) = outBuf(8460) Or &H20
-        If RadioData.ANALOGPrefs.btNXDNorANALOG(7) = -1 Then outBuf(8460) = outBuf(8460) Or &H40
+        If RadioData.ANALOGPrefs.btTxCTT(7) <> 0 Then outBuf(8460) = outBuf(8460) Or &H2
+        If RadioData.ANALOGPrefs.btTxBCL(7) <> 0 Then outBuf(8460) = outBuf(8460) Or &H4
+        If RadioData.ANALOGPrefs.bt300HzHPF(7) <> 0 Then outBuf(8460) = outBuf(8460) Or &H10
+        If RadioData.ANALOGPrefs.btTx300HzHPF(7) <> 0 Then outBuf(8460) = outBuf(8460) Or &H20
+        If RadioData.ANALOGPrefs.btNXDNorANALOG(7) <> 0 Then outBuf(8460) = outBuf(8460) Or &H40
 
         ' Control character sequence
         x = 7076

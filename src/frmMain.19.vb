@@ -78,13 +78,13 @@ Partial Public Class frmMain
                             sender.Text = Format(Math.Round(0.0025 * (Math.Round(cFreq / 0.0025, 0)), 5), "###.000000")
                         End If
                     Else
-                        ' Same nearest-grid test against 3125 Hz and 6250 Hz; a tie takes the Else
+                        ' Same nearest-grid test against 6250 Hz and 5000 Hz; a tie takes the Else
                         ' branch.
                         CurrVal = Val(cFreq) * 1000000
-                        val1 = (CurrVal + 1562.5) \ 3125
-                        val2 = (CurrVal + 3125) \ 6250
-                        val3 = Math.Abs(CurrVal - val1 * 3125)
-                        val4 = Math.Abs(CurrVal - val2 * 6250)
+                        val1 = (CurrVal + 3125) \ 6250
+                        val2 = (CurrVal + 2500) \ 5000
+                        val3 = Math.Abs(CurrVal - val1 * 6250)
+                        val4 = Math.Abs(CurrVal - val2 * 5000)
                         If val3 < val4 Then
                             'use 12.5 kHz spacing
                             sender.Text = Format(Math.Round(0.00625 * (Math.Round(cFreq / 0.00625, 0)), 5), "###.000000")

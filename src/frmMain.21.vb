@@ -123,6 +123,8 @@ Partial Public Class frmMain
     Private Sub cmbPwrTblPwrLvl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPwrTblPwrLvl.SelectedIndexChanged
 
         If Not Reading Then
+            ' With no frequency selected, this takes the same fallback as the frequency list.
+            If cmbPwrTblFreq.SelectedIndex < 0 Then cmbPwrTblFreq.SelectedIndex = LastFreq + 1
             rtbPwrTblPot.Text = PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex)
             rtbPwrTblPot.SelectionAlignment = HorizontalAlignment.Center
             hsPwrTblPot.Value = PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex)

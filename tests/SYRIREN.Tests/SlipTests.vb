@@ -66,4 +66,52 @@ Public Class SlipTests
                    End Sub)
         End Using
     End Sub
+
+    ' A UHF frequency snaps to whichever grid, 6.25 kHz or 5 kHz, it lies on; one on both
+    ' keeps its value.
+    <Fact>
+    Public Sub UhfFrequencyKeepsItsGrid()
+        Using radio As New Radio("uhfgrid")
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Using d As New Dialogs()
+                           For Each typed In {"452.5625", "452.5125", "452.5"}
+                               Ui.Enter(Main.rtbTXFreq_1, typed)
+                               Assert.Equal((CDec(typed) * 1000000).ToString("0"), Text.Encoding.ASCII.GetString(radio.Image(), 7516, 9))
+                           Next
+                       End Using
+                   End Sub)
+        End Using
+    End Sub
+
+    ' Save EE to File keeps each channel's analog flags as the radio holds them.
+    <Fact>
+    Public Sub SavedFileKeepsTheAnalogFlags()
+        Using radio As New Radio("analogflags", image:=Sub(m) m(8444) = &H76)
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Dim image = Saved(radio.Folder)
+                       Assert.Equal({&H72, &H72, &H72, &H72, &H72, &H76, &H72, &H72}, Enumerable.Range(0, 8).Select(Function(n) CInt(image(8404 + 8 * n))))
+                   End Sub)
+        End Using
+    End Sub
+
+    ' After a frequency is typed into the power table's list, a power level can still be chosen:
+    ' it shows the pot of the slot past the last frequency, which the write left at 0.
+    <Fact>
+    Public Sub PowerLevelAfterATypedFrequency()
+        Using radio As New Radio("typedfreq")
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Ui.Enter(Main.cmbPwrTblFreq, "455000000")
+                       ' Under Mono the list's edit box takes each key after the list, the Enter
+                       ' too, and drops the list's selection, as typing does.
+                       Dim edit = GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.cmbPwrTblFreq)
+                       Ui.Press(DirectCast(edit, Control), vbCr)
+                       Main.cmbPwrTblPwrLvl.SelectedIndex = 1
+                       Assert.Equal(3, Main.cmbPwrTblFreq.SelectedIndex)
+                       Assert.Equal("0", Main.rtbPwrTblPot.Text)
+                   End Sub)
+        End Using
+    End Sub
 End Class
