@@ -521,11 +521,11 @@ endoferr:
 
         x = 8398
         For y = 0 To 7
-            RadioData.ANALOGPrefs.u8TxToneNum(y) = inbuf(x + y * 5)
-            RadioData.ANALOGPrefs.u8RxToneNum(y) = inbuf(x + y * 5 + 1)
-            RadioData.ANALOGPrefs.bt300HzHPF(y) = IIf(inbuf(x + y * 5 + 7) And &H10, True, False)
-            RadioData.ANALOGPrefs.btTx300HzHPF(y) = IIf(inbuf(x + y * 5 + 7) And &H20, True, False)
-            RadioData.ANALOGPrefs.btNXDNorANALOG(y) = IIf(inbuf(x + y * 5 + 7) And &H40, True, False)
+            RadioData.ANALOGPrefs.u8TxToneNum(y) = inbuf(x + y * 8)
+            RadioData.ANALOGPrefs.u8RxToneNum(y) = inbuf(x + y * 8 + 1)
+            RadioData.ANALOGPrefs.bt300HzHPF(y) = IIf(inbuf(x + y * 8 + 7) And &H10, True, False)
+            RadioData.ANALOGPrefs.btTx300HzHPF(y) = IIf(inbuf(x + y * 8 + 7) And &H20, True, False)
+            RadioData.ANALOGPrefs.btNXDNorANALOG(y) = IIf(inbuf(x + y * 8 + 7) And &H40, True, False)
         Next
 
         ' These replace the three flags just set in the loop above with bits from the bytes at
@@ -594,12 +594,11 @@ endoferr:
         Next
 
         ' 64 four-byte little-endian words run from 7124 to 7379 and are stored as decimal text.
-        ' The same Integer overflow applies as in the power table: a top byte of &H80 or more
-        ' skips the entry, and it keeps its earlier text.
+        ' The top byte is widened to Long, so a top byte of &H80 or more does not overflow.
         x = 7124
         For y = 0 To 63
             i = y * 4 + x
-            RadioData.NXDNPrefs.chTXkeyDLP(y) = (inbuf(i + 3) * &H1000000 + inbuf(i + 2) * &H10000 + inbuf(i + 1) * 256 + inbuf(i)).ToString
+            RadioData.NXDNPrefs.chTXkeyDLP(y) = (CLng(inbuf(i + 3)) * &H1000000 + inbuf(i + 2) * &H10000 + inbuf(i + 1) * 256 + inbuf(i)).ToString
         Next
 
         InBuftoRadioData = True
@@ -1301,7 +1300,7 @@ ErrExit:
 
         End If
         If InStr(Echo, "Error") > 0 Then
-            Stop
+            Exit Function
         End If
 
         System.Threading.Thread.Sleep(100) 'give the radio time to program the eeprom with the new frequency
@@ -1390,9 +1389,9 @@ ErrExit:
                 Echo = Echo & Chr(returnData(x))
             Next
 
-            'stop the code on an error response
+            'an error response is a failure
             If InStr(Echo, "Error") > 0 Then
-                Stop
+                SendCmd = False : Exit Function
             End If
 
             If respondLength >= Count Then
@@ -1430,8 +1429,8 @@ ErrExit:
         Dim returnData As Byte()
 
 
-        ' Follows the same retry and timing rules as SendCmd, but with no ping first and no stop
-        ' on an "Error" reply.
+        ' Follows the same retry and timing rules as SendCmd, but with no ping first and an "Error"
+        ' reply is not a failure.
         Swire = False
         SendCmd_NoPing = True
         Echo = ""
@@ -1520,14 +1519,13 @@ ErrExit:
                 Echo = Echo & Chr(returnData(x))
             Next
 
-            'stop the code on an error response
+            'an error response is a failure
             If InStr(Echo, "Error") > 0 Then
-                Stop
+                SendCmd_2 = False : Exit Function
             End If
 
-            ' Success is judged on the bytes waiting after the read above, not on those just
-            ' copied into Echo.
-            respondLength = frmMain.SerialPort1.BytesToRead
+            ' Success is judged on the bytes just copied into Echo.
+            respondLength = UBound(returnData)
             If respondLength >= Count Then
                 Swire = True
             Else
@@ -1594,7 +1592,7 @@ ErrExit:
             Next
 
             If InStr(Echo, "Error") > 0 Then
-                Stop
+                Exit Sub
             End If
 
             If Not BootInProcess Then System.Threading.Thread.Sleep(50)
@@ -1739,7 +1737,7 @@ ReopenPort:
 
         ' Setting a starting speed to avoid collisions with any other applications using the port to
         ' program the radios before testing the port and changing the speed.
-        frmMain.SerialPort1.BaudRate = 57600
+        frmMain.SerialPort1.BaudRate = baudspeed
 
         Do
             diaProgCfg.cmdTest.Text = "Testing at " & baudspeed
