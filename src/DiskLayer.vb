@@ -37,8 +37,8 @@ Module DiskLayer
         OpenFileDialog2.InitialDirectory = SaveFileDialog2.InitialDirectory
         SaveFileDialog2.InitialDirectory = SaveFileDialog2.InitialDirectory
 
-        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            FileName = SaveFileDialog1.FileName
+        If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
+            FileName = SaveFileDialog2.FileName
             If InStr(FileName, ".") = 0 Then
                 If frmMain.cbCCmode.Checked Then
                     FileName = FileName & ".ccf"
@@ -123,7 +123,7 @@ Module DiskLayer
             OpenFileDialog1.FilterIndex = 1
         End If
 
-        If OpenFileDialog1.InitialDirectory = "" Then
+        If OpenFileDialog2.InitialDirectory = "" Then
             If SaveFileDialog2.InitialDirectory = "" Then
                 SaveFileDialog2.InitialDirectory = Application.StartupPath
                 OpenFileDialog2.InitialDirectory = Application.StartupPath
@@ -141,7 +141,7 @@ Module DiskLayer
             OpenFileDialog2.InitialDirectory = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
             FileName = OpenFileDialog2.FileName
 
-            inFile = New System.IO.BinaryReader(System.IO.File.Open(FileName, System.IO.FileMode.Open))
+            inFile = New System.IO.BinaryReader(System.IO.File.Open(FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read))
             Try
                 ' A file shorter than 48 bytes throws here. Finally still closes the file, and the
                 ' exception leaves the function.
