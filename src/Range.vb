@@ -19,14 +19,14 @@ Module Range
     Public Function FreqRangeCheck(ByRef field As Object, ByRef RadioData As types.t_Radio) As Boolean
         ' Limits come from the radio data on every call, not from the field Tag. Both bounds are
         ' inclusive. An out-of-range entry is left in the field for the user to correct.
-        ' Non-numeric text makes CDbl throw, and there is no handler here.
+        ' Non-numeric text is treated as out of range.
         Dim tmpOK As Boolean = True
         If field.Text = "" Then
             field.Text = "0"
         End If
         thisMax = Val(RadioData.ReadOnlys.RADFRQH)
         thisMin = Val(RadioData.ReadOnlys.RADFRQL)
-        If CDbl(field.Text) > thisMax Or CDbl(field.Text) < thisMin Then
+        If Not IsNumeric(field.Text) OrElse CDbl(field.Text) > thisMax Or CDbl(field.Text) < thisMin Then
             field.ForeColor = Color.Red
             MsgBox("Frequency entered is outside the radio's specified range of " & thisMin & " to " & thisMax & " MHz", MsgBoxStyle.Exclamation, "Warning!")
             field.ForeColor = Color.Black
@@ -46,7 +46,7 @@ Module Range
         If field.Text = "" Then
             field.Text = "0"
         End If
-        If CDbl(field.Text) > thisMax Then
+        If Not IsNumeric(field.Text) OrElse CDbl(field.Text) > thisMax Then
             field.ForeColor = Color.Red
             MsgBox("Value must be between " & thisMin & " and " & thisMax, MsgBoxStyle.Exclamation, "Out of Range!")
             field.ForeColor = Color.Black
