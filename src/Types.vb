@@ -389,8 +389,8 @@ Module types
     Public Function TableFreqStr(ByVal Index)
         '--------------- IPP
 
-        Dim freqIndex As Byte = BcdToBin(RadioData.ChanStruct(Index, 1) - 1) 'Compute BCD to decimal to arry freq index value
-        ' The raw byte is reduced by 1 before BCD decoding, so a stored &H12 selects
+        Dim freqIndex As Byte = BcdToBin(RadioData.ChanStruct(Index, 1)) - 1 'Compute BCD to decimal to arry freq index value
+        ' The raw byte is BCD decoded and then reduced by 1, so a stored &H12 selects
         ' FreqTable(11).
         TableFreqStr = FormatFreq(RadioData.FreqTable(freqIndex))
 
