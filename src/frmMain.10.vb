@@ -116,8 +116,8 @@ Partial Public Class frmMain
         On Error Resume Next
         Dim RXfreq As String
         Dim Bptr As Integer
-        Dim FreqRead As Long
-        Dim freq As Long
+        Dim FreqRead As Double
+        Dim freq As Double
         Dim quot625 As Long
 
         Dim FreqFormat As String
@@ -223,7 +223,7 @@ Partial Public Class frmMain
         ' The added 75 lets a value up to 75 units below a raster point still leave a small
         ' remainder. Example: 450.00625 gives 45000700, a remainder of 75 against 625 but 200
         ' against 500, so the 6.25 raster wins.
-        FreqRead = Val(fieldv) * 1000.0 * 100.0 + 75
+        FreqRead = CLng(Val(fieldv) * 1000.0 * 100.0 + 75)
         quot625 = FreqRead \ 625      'determine if this frequency is an exact multiple of 6.25 kHz
         Dim freq500 As Integer = FreqRead \ 500
         Dim rem625 As Long = FreqRead - quot625 * 625
@@ -231,26 +231,26 @@ Partial Public Class frmMain
         ' A tie goes to the 5 raster: 450.000 gives 45000075, which leaves 75 against both 625 and
         ' 500.
         If rem625 < rem500 Then
-            freq = Val(fieldv) * 1000.0 / 6.25
+            freq = CLng(Val(fieldv) * 1000.0 / 6.25)
             freq = freq * 6.25 / 1000.0
         Else
-            freq = Val(fieldv) * 1000.0 / 5.0
+            freq = CLng(Val(fieldv) * 1000.0 / 5.0)
             freq = freq * 5.0 / 1000.0
         End If
 
         fieldv = RadioData.ReadOnlys.RADFRQH
         ' Same raster choice for the upper edge. After this block FreqRead holds the upper edge
         ' value used in the entries below, not the scaled number.
-        FreqRead = Val(fieldv) * 1000.0 * 100.0 + 75
+        FreqRead = CLng(Val(fieldv) * 1000.0 * 100.0 + 75)
         quot625 = FreqRead \ 625      'determine if this frequency is an exact multiple of 6.25 kHz
         freq500 = FreqRead \ 500
         rem625 = FreqRead - quot625 * 625
         rem500 = FreqRead - freq500 * 500
         If rem625 < rem500 Then
-            FreqRead = Val(fieldv) * 1000.0 / 6.25
+            FreqRead = CLng(Val(fieldv) * 1000.0 / 6.25)
             FreqRead = FreqRead * 6.25 / 1000.0
         Else
-            FreqRead = Val(fieldv) * 1000.0 / 5.0
+            FreqRead = CLng(Val(fieldv) * 1000.0 / 5.0)
             FreqRead = FreqRead * 5.0 / 1000.0
         End If
 
