@@ -435,7 +435,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If Not SendCmd("*021D23" & sender.text & vbCr, 2, 1) Then
+            If Not SendCmd("*021D27" & sender.text & vbCr, 2, 1) Then
                 MsgBox("Error Writing Data!", vbCritical, "Data Write Error!")
             Else ' it worked
                 UpdateDOP()
