@@ -32,8 +32,8 @@ Partial Public Class frmMain
             ' The formatted text is converted back to a number so that Hex can split it into
             ' bytes.
             Parmval = s
-            s2 = Hex(Parmval)
-            ' The split assumes Hex returns 7 or 8 digits, i.e. a value from 16,777,216 up. With 7
+            s2 = Hex(Parmval).PadLeft(7, "0"c)
+            ' The split assumes 7 or 8 digits, so shorter hex text is padded with leading zeros. With 7
             ' digits the top byte is a single digit. For example, 150000000 gives "8F0D180",
             ' written as "8", "F0", "D1", "80".
             If Len(s2) = 7 Then
@@ -105,12 +105,12 @@ Partial Public Class frmMain
             ' allow <cr>
         ElseIf e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
-            ' Val gives 0 for empty or non-numeric text. That is outside the 7-or-8-digit range
-            ' the split below expects.
+            ' Val gives 0 for empty or non-numeric text. The hex text is padded to at least 7
+            ' digits for the split below.
             s = formattedString2(Val(sender.text), 9)
             txtFREQHILIM.Text = s
             Parmval = s
-            s2 = Hex(Parmval)
+            s2 = Hex(Parmval).PadLeft(7, "0"c)
             If Len(s2) = 7 Then
                 x1 = 0
                 newind = 1
@@ -170,12 +170,16 @@ Partial Public Class frmMain
         ElseIf e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             s = txtAFreqLow.Text
+            If Len(s) < 3 Then
+                MsgBox("Enter three digits!", MsgBoxStyle.Exclamation, "Data Write Error!")
+                Exit Sub
+            End If
 
             ' The stored value is updated before any write, so it changes even if a write fails.
             AFreqLow = s
 
-            ' With fewer than three characters, Mid returns an empty string and Asc raises an
-            ' error partway through the writes.
+            ' Fewer than three characters are refused above, since Mid would return an empty
+            ' string and Asc would raise an error partway through the writes.
             If SendCmd("*02" & formattedHexint(7424, 4) & formattedHex(Asc(Mid(s, 1, 1)), 2) & vbCr, 11, 1) Then
             Else
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
@@ -217,6 +221,10 @@ Partial Public Class frmMain
         ElseIf e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             s = txtAFreqMid.Text
+            If Len(s) < 3 Then
+                MsgBox("Enter three digits!", MsgBoxStyle.Exclamation, "Data Write Error!")
+                Exit Sub
+            End If
 
             AFreqMid = s
 
@@ -260,6 +268,10 @@ Partial Public Class frmMain
         ElseIf e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             s = txtAFreqHigh.Text
+            If Len(s) < 3 Then
+                MsgBox("Enter three digits!", MsgBoxStyle.Exclamation, "Data Write Error!")
+                Exit Sub
+            End If
 
             AFreqHigh = s
 
