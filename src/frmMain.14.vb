@@ -79,6 +79,7 @@ Partial Public Class frmMain
                 If msgboxresult = vbCancel Then
                     ' Cancel puts the previous tab back and returns before tcMainIndex is updated.
                     tcMain.SelectedIndex = Globals.tcMainIndex
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 Else
                     alignwarn = False
@@ -375,7 +376,7 @@ Partial Public Class frmMain
                 sender.Text = OldValue
                 sender.MaxLength = Globals.MyLength
                 sender.Focus()
-                sender.Select(index, sender.text.length)
+                sender.Select(0, sender.text.length)
             Else
                 ' On a failed write the box reverts, and neither the RAM structure nor ChangesMade
                 ' is touched.
