@@ -33,7 +33,7 @@ Partial Public Class frmMain
                 ' back along with the old text.
                 sender.MaxLength = MyLength
                 sender.Focus()
-                sender.Select(cCh, sender.Text.Length)
+                sender.Select(0, sender.Text.Length)
             Else
                 ' The device is written before anything is recorded. A failed write restores the
                 ' old text and skips recording and the change flag.
@@ -82,7 +82,7 @@ Partial Public Class frmMain
                 sender.Text = OldValue
                 sender.MaxLength = MyLength
                 sender.Focus()
-                sender.Select(cCh, sender.Text.Length)
+                sender.Select(0, sender.Text.Length)
             Else
                 If Not SendCmd20(formattedString(4, 2), formattedHexint(newValue, 2), cCh) Then
                     sender.Text = OldValue
@@ -119,11 +119,12 @@ Partial Public Class frmMain
                 sender.Text = OldValue
                 sender.MaxLength = MyLength
                 sender.Focus()
-                sender.Select(cCh, sender.Text.Length)
+                sender.Select(0, sender.Text.Length)
             Else
                 ' The address steps by 80 per channel: channel 0 gives 7569 and channel 7 gives
                 ' 8129. Both fit the 4-digit hex field.
                 If Not (SendCmd19(formattedHexint(cCh * 80 + 7516 + 52 + 1, 4), formattedString(sender.Text, 4), cCh)) Then
+                    sender.Text = OldValue
                     BadWrite()
                     Exit Sub
                 End If
