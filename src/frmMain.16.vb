@@ -140,6 +140,7 @@ Partial Public Class frmMain
                         MsgBox("The selected channel does not have frequency data.", , "No Channel Data")
                         cmbSelectChan.SelectedIndex = 8
                         LastChannel = 8
+                        Exit Sub
                     Else
                         tlpDevBal_1.Enabled = False
                         ' Indexes 0 to 7 map to the Ch1 to Ch8 deviation boxes. Only the box for
@@ -496,7 +497,7 @@ Partial Public Class frmMain
             End If
             Select Case cmbSelectChan2.SelectedIndex
                 Case 8
-                    If TempRamChan2 <> 4 Then
+                    If TempRamChan2 <> 8 Then
                         Cursor = Cursors.WaitCursor
                         Try
                             ' An exception from "*70C" is swallowed so that "*999" is still sent.
