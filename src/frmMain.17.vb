@@ -92,6 +92,7 @@ Partial Public Class frmMain
                 viewDev = "04"
                 bm = CustDevN
                 da = currAlignmentData.DEVIATIONN(j)
+                da = (da + &H400)
                 bl = &H48
             End If
             If (AlignBandWidth = 0) Then
