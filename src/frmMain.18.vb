@@ -269,7 +269,7 @@ Partial Public Class frmMain
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
-    Private Sub hsRX_Offset_Enter(sender As Object, e As System.EventArgs) Handles rtbRX_Offset.Leave
+    Private Sub hsRX_Offset_Enter(sender As Object, e As System.EventArgs) Handles hsRX_Offset.Enter
         OldValue = rtbRX_Offset.Text
     End Sub
 
