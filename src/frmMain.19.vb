@@ -47,7 +47,7 @@ Partial Public Class frmMain
                 Else
                     ' Pads to nine digits, so the first three digits are always whole MHz: "151.5"
                     ' gives "1515", then "151500000", which is 151.5 MHz.
-                    Do Until Len(cFreq) = 9
+                    Do Until Len(cFreq) >= 9
                         cFreq = cFreq & "0"
                     Loop
                 End If

@@ -118,6 +118,13 @@ Public Class FormJobsTests
                        Assert.Equal(&H55, CInt(currAlignmentData.MODBAL(1)))
                        Assert.Equal(&H66, CInt(currAlignmentData.DEVIATIONA(1)))
                        Assert.Equal(&H77, CInt(currAlignmentData.DEVIATIONN(1)))
+                       ' Ten digits, as when the point is taken out and a digit typed, are out of
+                       ' band: Cancel on the warning puts the channel's frequency back.
+                       Using d As New Dialogs(Dialogs.Click("Cancel"))
+                           Ui.Enter(Main.rtbTXFreq_2, "4515000001")
+                       End Using
+                       Assert.Equal("451.500000", Main.rtbTXFreq_2.Text)
+                       Assert.Equal("451500000", Encoding.ASCII.GetString(radio.Image(), 7516 + 80, 9))
                    End Sub)
         End Using
     End Sub
