@@ -11,16 +11,16 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub rtbCustID_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles rtbCustID.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Backspace is always let through so a full box can still be edited. Every other key is
-        ' dropped once the length reaches 36.
-        If Len(rtbCustID.Text) < 36 Or KeyAscii = 8 Then
+        ' Backspace is always let through so a full box can still be edited, and Enter so a full
+        ' box can still be committed. Every other key is dropped once the length reaches 36.
+        If Len(rtbCustID.Text) < 36 Or KeyAscii = 8 Or KeyAscii = 13 Then
             Select Case KeyAscii
                 Case 8
                     'Do nothing
                 Case 13
                     ' The committed text becomes the value that rtbCustID_Leave restores, so
                     ' leaving the box after Enter keeps this text.
-                    OldValue = rtbCustID.Text
+                    OldValue = Microsoft.VisualBasic.Left(rtbCustID.Text, 35)
                     eventArgs.Handled = True
                     ' Clearing the key along with Handled keeps the Enter from putting a line
                     ' break into the rich text box.
@@ -72,6 +72,7 @@ Partial Public Class frmMain
         If Not (OldValue = sender.Text) Then
             sender.Text = OldValue
         End If
+        RadioData.ProductID.CustomerIDNum = OldValue
     End Sub
 
     ''' <summary>

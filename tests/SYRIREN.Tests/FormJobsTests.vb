@@ -102,6 +102,25 @@ Public Class FormJobsTests
         End Using
     End Sub
 
+    ' A full customer ID box still commits on Enter, its first 35 characters; an edit left
+    ' without Enter is dropped, from the box and from what is saved.
+    <Fact>
+    Public Sub CustomerIdCommitsWhenFull()
+        Using radio As New Radio("custid")
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Dim id = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"
+                       Ui.Enter(Main.rtbCustID, id)
+                       Assert.Equal(id.Substring(0, 35), Encoding.ASCII.GetString(radio.Image(), 7476, 35))
+                       Main.rtbCustID.Text = "XYZ"
+                       Ui.Press(Main.rtbCustID, "Q")
+                       GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.rtbCustID, New Object() {EventArgs.Empty})
+                       Assert.Equal(id.Substring(0, 35), Main.rtbCustID.Text)
+                       Assert.Equal(id.Substring(0, 35), RadioData.ProductID.CustomerIDNum)
+                   End Sub)
+        End Using
+    End Sub
+
     ' After a TX frequency is entered, the channel's balance and deviation are read back from
     ' the radio, not from an old reply.
     <Fact>
