@@ -21,6 +21,7 @@ Partial Public Class frmMain
         'Send Power Reference Message to Control Handler
 
         If e.KeyChar = ChrW(Keys.Enter) Then
+            e.KeyChar = ChrW(0)
             Dim M As Double
             Dim N As Integer
 
@@ -85,6 +86,7 @@ Partial Public Class frmMain
         'Send Power Reference Message to Control Handler
 
         If e.KeyChar = ChrW(Keys.Enter) Then
+            e.KeyChar = ChrW(0)
             Dim M As Double
             Dim N As Integer
             M = Val(sender.Text)
