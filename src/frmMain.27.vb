@@ -264,6 +264,8 @@ Partial Public Class frmMain
         End Select
         SendCmd("*02" & TuningComm.formattedHexint(X, 4) & TuningComm.formattedHex(Tmp, 2) & vbCr, 10, 1)
         Me.Cursor = Cursors.Default
+        ChangesMade = ChangesMade _
+            Or &H800
 
     End Sub
 End Class
