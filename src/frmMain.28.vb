@@ -197,7 +197,7 @@ Partial Public Class frmMain
     Private Sub rtbRXGN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRXGN.Leave
         ' Text that was edited but never committed with Enter is put back to the last committed
         ' value.
-        If sender.Text <> OldValue Then sender.Text = Format(Val(OldValue), "###")
+        If sender.Text <> OldValue Then sender.Text = IIf(Val(OldValue) = 0, "0", Format(Val(OldValue), "###"))
         rtbRXGN.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
