@@ -53,6 +53,7 @@ Partial Public Class frmMain
             Dim objReader As StreamReader
             Dim sLine As String
             objReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
+            Try
 
             ' File layout is a "rrcp2" header line, one skipped line, then the whole image as one
             ' line of hex text.
@@ -64,9 +65,6 @@ Partial Public Class frmMain
                 ' Mid is 1-based and each byte takes two hex characters, so 18432 characters fill
                 ' bytes 0 to 9215.
                 For buffPosition = 1 To 18432 Step 2
-                    If buffPosition = 7080 Then
-                        Debugger.Break()
-                    End If
                     outBuf(cpos) = CByte(hex2num(Mid(sLine, buffPosition, 2)))
                     cpos += 1
                 Next
@@ -78,7 +76,9 @@ Partial Public Class frmMain
 
             op = True
 
-            objReader.Close()
+            Finally
+                objReader.Close()
+            End Try
         End If
 
         Return op
@@ -107,6 +107,7 @@ Partial Public Class frmMain
                 Me.Refresh()
 
                 Restore = True
+                Try
 
                 ' The image is written section by section before the radio is read back.
                 InitChnlInfo()
@@ -127,7 +128,9 @@ Partial Public Class frmMain
 
                 ReadRadio()
 
-                Restore = False
+                Finally
+                    Restore = False
+                End Try
             End If
         End If
 
@@ -175,7 +178,6 @@ Partial Public Class frmMain
             cpos = 7516 + (80 * index) + 78  'latch setting
             ' "*02" carries a four-digit hex address followed by the data as hex.
             SendCmd("*02" & formattedHexint(cpos, 4) & formattedHexint(outBuf(cpos), 2) & Chr(13), 10, 1)
-            If InStr(Echo, "Error") > 0 Then Debugger.Break()
 
             System.Threading.Thread.Sleep(100)
             UpdateProgressBar(ProgressBar1, ProgBar1Num)
@@ -395,6 +397,7 @@ AAError:
         ' Low byte first, as the image holds it.
         tmpString = formattedHex(outBuf(8282), 2) & formattedHex(outBuf(8283), 2)
         SendCmd("*02" & formattedHexint(8282, 4) & tmpString & Chr(13), 1, 1)
+        If ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum Then ProgressBar1.Value = 0
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
 
@@ -405,13 +408,14 @@ AAError:
             tmpString = hex2num(formattedHex(outBuf(tInt + 1), 2) & formattedHex(outBuf(tInt), 2))
 
             SendCmd("*18" & formattedString(tmpString, 4) & index & Chr(13), 2, 1)
-            nan = ProgressBar1.Value + ProgBar1Num > 100
+            nan = ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum
             If nan Then ProgressBar1.Value = 0
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
         Next
         tmpString = formattedHex(outBuf(8280), 2) & formattedHex(outBuf(8281), 2)
         SendCmd("*02" & formattedHexint(8280, 4) & tmpString & Chr(13), 1, 1)
+        If ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum Then ProgressBar1.Value = 0
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
 
@@ -442,7 +446,7 @@ AAError:
 
     Public Sub InitAudioInfo()
         Dim tmpString As String
-        Dim a As Byte
+        Dim a As String
 
         a = formattedString(outBuf(7579).ToString, 3)
         tmpString = "*10" & a & Chr(13)
