@@ -8,7 +8,7 @@ Partial Public Class frmMain
 
 
         Dim s As String
-        Dim l As Byte
+        Dim l As Integer
         Dim buf() As Byte
         Dim i, J As Integer
 
@@ -29,7 +29,7 @@ Partial Public Class frmMain
         If l > 0 Then
             ReDim buf(l)
             SerialPort1.Read(buf, 0, l)
-            For J = 0 To l
+            For J = 0 To l - 1
                 Echo = Echo & Chr(buf(J))
             Next
         End If
@@ -45,7 +45,7 @@ Partial Public Class frmMain
     Private Sub btnZeroIzeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZeroIzeAll.Click
 
 
-        Dim l As Byte
+        Dim l As Integer
         Dim buf() As Byte
         Dim i, J As Integer
 
@@ -63,11 +63,17 @@ Partial Public Class frmMain
         If l > 0 Then
             ReDim buf(l)
             SerialPort1.Read(buf, 0, l)
-            For J = 0 To l
+            For J = 0 To l - 1
                 Echo = Echo & Chr(buf(J))
             Next
         End If
         PingRadio()
+        For i = 0 To UBound(RadioData.NXDNPrefs.stRXCypher)
+            RadioData.NXDNPrefs.stRXCypher(i) = False
+        Next
+        For i = 0 To UBound(RadioData.NXDNPrefs.chTXkeyDLP)
+            RadioData.NXDNPrefs.chTXkeyDLP(i) = "0"
+        Next
         loadKeyData(KeyIndex)
         Me.Cursor = Cursors.Default
     End Sub
@@ -122,7 +128,9 @@ Partial Public Class frmMain
                 ' full line Len(sCmd) + 8 is 40. A failed send is tried once more.
                 If SendCmd("*02" + s + sCmd + vbCr + vbLf, (Len(sCmd) + 8), 1) = False Then
                     If SendCmd("*02" + s + sCmd + vbCr + vbLf, (Len(sCmd) + 8), 1) = False Then
-                        Debugger.Break()
+                        MsgBox("Programming failed at address " & s & ".", MsgBoxStyle.Critical, "Programming Error!")
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End If
                 End If
 
@@ -181,9 +189,6 @@ Partial Public Class frmMain
                 ' positions 1, 3, 5 and on. Characters 1-2 become outBuf(0), 3-4 become outBuf(1),
                 ' giving up to 9216 bytes from 18432 characters.
                 For ImageIndex = ImageCnt To 18432
-                    If ImageIndex = &H1BA8 Then
-                        Debugger.Break()
-                    End If
                     outBuf(MemoryCnt) = hex2num(Mid(IncomingLine, ImageIndex, 2))
                     MemoryCnt = MemoryCnt + 1
                     ImageIndex = ImageIndex + 1
@@ -315,6 +320,8 @@ Partial Public Class frmMain
                 tstr = tstr & "" + formattedHex(m, 2)
                 m = 0
             Next k
+        Else
+            Exit Sub
         End If
 
 
@@ -621,7 +628,7 @@ Partial Public Class frmMain
             ReDim buf(l)
             SerialPort1.Read(buf, 0, l)
             Echo = Chr(buf(0))
-            For i = 1 To l
+            For i = 1 To l - 1
                 Echo = Echo & Chr(buf(i))
             Next
 
