@@ -595,7 +595,7 @@ Partial Class frmMain
         Me.tlpFrequency_2.Controls.Add(Me.lblFreqChanNumb_4, 0, 2)
         Me.tlpFrequency_2.Controls.Add(Me.lblFreqChanNumb_5, 0, 3)
         Me.tlpFrequency_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tlpFrequency_2.Location = New System.Drawing.Point(5, 86)
+        Me.tlpFrequency_2.Location = New System.Drawing.Point(5, 117)
         Me.tlpFrequency_2.Name = "tlpFrequency_2"
         Me.tlpFrequency_2.RowCount = 7
         Me.tlpFrequency_2.RowStyles.Add(New System.Windows.Forms.RowStyle())
