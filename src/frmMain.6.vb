@@ -112,7 +112,7 @@ Partial Public Class frmMain
 
         Do While (True)
 
-            UpgradeFirmwareATSAMG55J19 = True
+            UpgradeFirmwareATSAMG55J19 = False
             Count = 0
 
             openFileDialog1.Filter = "Radio Data Files (*.S19)|*.S19"
@@ -212,7 +212,7 @@ Partial Public Class frmMain
                                     SerialPort1.Read(resultData, 0, Bytecount)
                                     ' CheckSum is reused here as a byte index, so any earlier
                                     ' dialog result held in it is lost.
-                                    For CheckSum = 0 To Bytecount
+                                    For CheckSum = 0 To Bytecount - 1
                                         Echo = Echo & Chr(resultData(CheckSum))
                                     Next
                                     If InStr(Echo, "g") Then Exit For
@@ -288,6 +288,7 @@ Partial Public Class frmMain
 
                 ' report done
                 MsgBox("Upgrade firmware complete. Cycle the power on the radio.", MsgBoxStyle.OkOnly, "Upgrade Successful!")
+                UpgradeFirmwareATSAMG55J19 = True
 
                 Me.Refresh()
                 Me.Cursor = Cursors.Default
@@ -547,7 +548,7 @@ Partial Public Class frmMain
                 ModelName = RTrim(IniData.ModelName)
                 ComSpeed = RTrim(IniData.ComSpeed)
                 iniCfg1 = IniData.iniCfg1
-                iniCfg1 = IniData.iniCfg2 'spare - currently not used
+                iniCfg2 = IniData.iniCfg2 'spare - currently not used
 
                 ' A stored port of 0 or above 256 takes the same reset path as a read error.
                 ' Execution then continues below with the defaults.
@@ -585,8 +586,8 @@ errorOpeningIni:
     Public Sub FixRCPSfile(ByVal sender As Object)
         Dim x%
 
-        ' Only the fifth character of the first list entry is taken, for example "COM 3" gives 3.
-        CurrComPort = Mid$(CStr(sender.Items.Item(0)), 5, 1) ' default to 1 
+        ' The text from the fifth character of the first list entry is taken, for example "COM 3" gives 3.
+        CurrComPort = Mid$(CStr(sender.Items.Item(0)), 5) ' default to 1 
         CurrFingerCode = "ATE"
         ModelName = "DTXHPNXDN-X60"
         ComSpeed = 38400
