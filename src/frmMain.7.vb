@@ -51,6 +51,7 @@ Partial Public Class frmMain
             HideStatus()
             Cursor = Cursors.Default
             Reading = False
+            LoadingFormData = False
             Return retValue
         End If
 
@@ -440,7 +441,7 @@ Partial Public Class frmMain
             Else
                 'UHF models
                 lblFCCID.Text = "AIERIT53-46530"
-                lblICID.Text = "1084A-RIT534653"
+                lblICID.Text = "1084A-RIT5346530"
             End If
         Else
             If VHFmodel Then
