@@ -96,7 +96,7 @@ Partial Public Class frmMain
                 cmbPwrTblPwrLvl.SelectedIndex = LastPower + 1
             Catch ex As Exception
                 Load_PwrTbl()
-                cmbPwrTblFreq.SelectedIndex = LastFreq + 1
+                cmbPwrTblFreq.SelectedIndex = cmbPwrTblFreq.Items.Count - 1
                 cmbPwrTblPwrLvl.SelectedIndex = LastPower + 1
             End Try
 

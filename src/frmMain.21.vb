@@ -179,7 +179,7 @@ Partial Public Class frmMain
             ' Enable the Freq and Power Combos
             cmbPwrTblFreq.Enabled = True
             cmbPwrTblPwrLvl.Enabled = True
-            cmbPwrTblFreq.SelectedIndex = LastFreq + 1
+            cmbPwrTblFreq.SelectedIndex = cmbPwrTblFreq.Items.Count - 1
             cmbPwrTblPwrLvl.SelectedIndex = LastPower + 1
         End If
         cmdMonitor.Enabled = True

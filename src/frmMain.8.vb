@@ -76,7 +76,7 @@ Partial Public Class frmMain
         yy = (65536 - yy) * -1 / 10
         If (yy > hsHiSq.Maximum Or yy < hsHiSq.Minimum) Then
             MsgBox("Carrier Detect On is out of range and must be Set.", MsgBoxStyle.OkOnly, "Carrier Detect Out of Range!")
-            yy = 0
+            yy = hsHiSq.Minimum
         End If
         hsHiSq.Value = Math.Round(yy)
         rtbHiSq.Text = Format(yy, "###.0")
@@ -87,7 +87,7 @@ Partial Public Class frmMain
         yy = (65536 - yy) * -1 / 10
         If (yy > hsLoSqSet.Maximum Or yy < hsLoSqSet.Minimum) Then
             MsgBox("Carrier Detect Off is out of range and must be Set.", MsgBoxStyle.OkOnly, "Carrier Detect Out of Range!")
-            yy = 0
+            yy = hsLoSqSet.Minimum
         End If
         hsLoSqSet.Value = Math.Round(yy)
         rtbLoSqSet.Text = Format(yy, "###.0")
@@ -294,8 +294,8 @@ Partial Public Class frmMain
 
         tcAlignIndex = 0  'reset RF tuning to the first tab
         Load_PwrTbl()
-        cmbPwrTblFreq.SelectedIndex = cmbPwrTblFreq.Items.Count
-        cmbPwrTblPwrLvl.SelectedIndex = cmbPwrTblPwrLvl.Items.Count
+        cmbPwrTblFreq.SelectedIndex = cmbPwrTblFreq.Items.Count - 1
+        cmbPwrTblPwrLvl.SelectedIndex = cmbPwrTblPwrLvl.Items.Count - 1
 
         Load_Tool_Tips()
 
@@ -409,8 +409,8 @@ Partial Public Class frmMain
 
         ' Selects the trailing "Not Selected or Add" entry. With three frequencies LastFreq is 2,
         ' so index 3 is picked.
-        cmbPwrTblFreq.SelectedIndex = LastFreq + 1
-        PwrTblFreqIndex = LastFreq + 1
+        cmbPwrTblFreq.SelectedIndex = cmbPwrTblFreq.Items.Count - 1
+        PwrTblFreqIndex = cmbPwrTblFreq.Items.Count - 1
         cmbPwrTblPwrLvl.SelectedIndex = LastPower + 1
         PwrTblPwrLvlIndex = LastPower + 1
 
