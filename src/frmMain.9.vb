@@ -136,7 +136,7 @@ Partial Public Class frmMain
 
             rtbDevSCh1.Text = 0
             rtbDevSCh1.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh1.Enabled = True
+            rtbDevSCh1.Enabled = False
         End If
 
         If FreqCh(1, 0) <> Nothing Then
@@ -165,7 +165,7 @@ Partial Public Class frmMain
 
             rtbDevSCh2.Text = 0
             rtbDevSCh2.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh2.Enabled = True
+            rtbDevSCh2.Enabled = False
         End If
 
         If FreqCh(2, 0) <> Nothing Then
@@ -194,7 +194,7 @@ Partial Public Class frmMain
 
             rtbDevSCh3.Text = 0
             rtbDevSCh3.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh3.Enabled = True
+            rtbDevSCh3.Enabled = False
         End If
 
         If FreqCh(3, 0) <> Nothing Then
@@ -223,7 +223,7 @@ Partial Public Class frmMain
 
             rtbDevSCh4.Text = 0
             rtbDevSCh4.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh4.Enabled = True
+            rtbDevSCh4.Enabled = False
         End If
 
         If FreqCh(4, 0) <> Nothing Then
@@ -252,7 +252,7 @@ Partial Public Class frmMain
 
             rtbDevSCh5.Text = 0
             rtbDevSCh5.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh5.Enabled = True
+            rtbDevSCh5.Enabled = False
         End If
 
         If FreqCh(5, 0) <> Nothing Then
@@ -281,7 +281,7 @@ Partial Public Class frmMain
 
             rtbDevSCh6.Text = 0
             rtbDevSCh6.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh6.Enabled = True
+            rtbDevSCh6.Enabled = False
         End If
 
         If FreqCh(6, 0) <> Nothing Then
@@ -310,7 +310,7 @@ Partial Public Class frmMain
 
             rtbDevSCh7.Text = 0
             rtbDevSCh7.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh7.Enabled = True
+            rtbDevSCh7.Enabled = False
         End If
 
         If FreqCh(7, 0) <> Nothing Then
@@ -339,7 +339,7 @@ Partial Public Class frmMain
 
             rtbDevSCh8.Text = 0
             rtbDevSCh8.SelectionAlignment = HorizontalAlignment.Center
-            rtbDevSCh8.Enabled = True
+            rtbDevSCh8.Enabled = False
         End If
     End Sub
 
