@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     'Defined for high level timing loops
-    Private Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Private Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     ''' <summary>
     ''' Start reading for the timing loops. Elapsed time is a later timeGetTime() minus this value,
     ''' in milliseconds. timeGetTime counts from Windows start and wraps after 2^32 ms, about 49.7
