@@ -155,6 +155,7 @@ Partial Public Class frmMain
         ' year.
         Dim ws As Integer = DatePart(DateInterval.WeekOfYear, DateTime.Today, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
         Dim yr As Integer = DatePart(DateInterval.Year, DateTime.Today, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+        If ws > 50 AndAlso DateTime.Today.Month = 1 Then yr -= 1
 
         rtbYear.Text = yr.ToString
         ' Pads the week to two digits, so week 5 shows as "05".
@@ -254,7 +255,7 @@ Partial Public Class frmMain
                 rbPwr_H.Checked = True
             Case Else
                 rbPwr_Other.Checked = True
-                rtbPower.Enabled = False
+                rtbPower.Enabled = True
                 lbl_Power.Visible = True
                 ' Subtracting 48 turns a digit's character code into its value; for example, 55
                 ' gives 7. This is the only fallback that shows a number instead of Chr.
