@@ -73,9 +73,9 @@ Module printfile
     Sub Load_P_Data()
         Dim fSz As Int16 = 9
 
-        Dim fntU As New Font("Courier New", fSz, FontStyle.Underline)
-        Dim f2 As New Font("Courier New", fSz, FontStyle.Bold)
-        Dim f3 As New Font("Courier New", fSz, FontStyle.Regular)
+        Static fntU As New Font("Courier New", fSz, FontStyle.Underline)
+        Static f2 As New Font("Courier New", fSz, FontStyle.Bold)
+        Static f3 As New Font("Courier New", fSz, FontStyle.Regular)
 
         Dim printX As Int32
         Dim printY As Int32
