@@ -984,15 +984,15 @@ ErrExit:
 
         Dim LENGTH As Byte
         LENGTH = 8
-        SendCmd("*051D22" + vbCr, LENGTH, 2)
+        SendCmd("*05" + Plus_EEModelBand + vbCr, LENGTH, 2)
         EEModelNum(0) = CByte(hex2num(Mid(Echo, Len(Echo) - 4, 2)))
         EEModelNum(1) = CByte(hex2num(Mid(Echo, Len(Echo) - 6, 2)))
 
-        SendCmd("*051D24" + vbCr, LENGTH, 2)
+        SendCmd("*05" + Plus_EEModelConn + vbCr, LENGTH, 2)
         EEModelNum(2) = CByte(hex2num(Mid(Echo, Len(Echo) - 4, 2)))
         EEModelNum(3) = CByte(hex2num(Mid(Echo, Len(Echo) - 6, 2)))
 
-        SendCmd("*051D26" + vbCr, LENGTH, 2)
+        SendCmd("*05" + Plus_EEModelMaxPwr_Reg + vbCr, LENGTH, 2)
         EEModelNum(4) = CByte(hex2num(Mid(Echo, Len(Echo) - 4, 2)))
         EEModelNum(5) = CByte(hex2num(Mid(Echo, Len(Echo) - 6, 2)))
 

@@ -303,8 +303,8 @@ Partial Public Class frmMain
 
 #Region "BAND_ID"
     ''' <summary>
-    ''' Writes the selected band as a single two-hex-digit value at 1D22. Here the address and value
-    ''' are inline in the *02 command instead of formatted.
+    ''' Writes the selected band as a single two-hex-digit value at 1D22. The address and value go
+    ''' into the *02 command as they are, with no further formatting.
     ''' </summary>
     Private Sub rbBand(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbVHF1.Click, rbVHF2.Click, rbUHF3.Click, rbUHF4.Click
         Dim s As String = ""
@@ -320,7 +320,7 @@ Partial Public Class frmMain
             s = "34"
         End If
 
-        If SendCmd("*021D22" & s & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelBand & s & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -355,7 +355,7 @@ Partial Public Class frmMain
         rtbSubBand.Text = s
         rtbSubBand.SelectionAlignment = HorizontalAlignment.Center
 
-        If SendCmd("*021D23" & s & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelSubBand & s & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -382,7 +382,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If SendCmd("*021D23" & sender.text & vbCr, 2, 1) Then
+            If SendCmd("*02" & Plus_EEModelSubBand & sender.text & vbCr, 2, 1) Then
                 UpdateDOP()
                 SendCmd("*04" & vbCr, 1, 1)
                 lbl_SubBand.Visible = True
@@ -417,7 +417,7 @@ Partial Public Class frmMain
         rtbBandwidth.Text = s
         rtbBandwidth.SelectionAlignment = HorizontalAlignment.Center
 
-        If SendCmd("*021D25" & s & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelChBw & s & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -440,7 +440,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If SendCmd("*021D25" & sender.text & vbCr, 2, 1) Then
+            If SendCmd("*02" & Plus_EEModelChBw & sender.text & vbCr, 2, 1) Then
                 UpdateDOP()
                 SendCmd("*04" & vbCr, 1, 1)
                 lbl_Bandwidth.Visible = True
@@ -475,7 +475,7 @@ Partial Public Class frmMain
         rtbConnector.Text = s
         rtbConnector.SelectionAlignment = HorizontalAlignment.Center
 
-        If SendCmd("*021D24" & s & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelConn & s & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -498,7 +498,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If SendCmd("*021D24" & sender.text & vbCr, 2, 1) Then
+            If SendCmd("*02" & Plus_EEModelConn & sender.text & vbCr, 2, 1) Then
                 UpdateDOP()
                 SendCmd("*04" & vbCr, 1, 1)
                 lbl_Connector.Visible = True
@@ -532,7 +532,7 @@ Partial Public Class frmMain
         rtbPower.Text = s
         rtbPower.SelectionAlignment = HorizontalAlignment.Center
 
-        If SendCmd("*021D26" & s & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelMaxPwr_Reg & s & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -555,7 +555,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If SendCmd("*021D26" & sender.text & vbCr, 2, 1) Then
+            If SendCmd("*02" & Plus_EEModelMaxPwr_Reg & sender.text & vbCr, 2, 1) Then
                 UpdateDOP()
                 SendCmd("*04" & vbCr, 1, 1)
                 lbl_Power.Visible = True

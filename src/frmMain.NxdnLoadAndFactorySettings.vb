@@ -405,7 +405,7 @@ Partial Public Class frmMain
 
         ' The save command (*04) and the DOP update run only when the write succeeds. If it
         ' fails, the user sees an error box and nothing is saved.
-        If SendCmd("*021D27" & temp_str & vbCr, 2, 1) Then
+        If SendCmd("*02" & Plus_EEModelReg & temp_str & vbCr, 2, 1) Then
             UpdateDOP()
             SendCmd("*04" & vbCr, 1, 1)
         Else
@@ -435,7 +435,7 @@ Partial Public Class frmMain
         If e.KeyChar = vbCr Then
             e.KeyChar = Chr(0)
             sender.MaxLength = MyLength
-            If Not SendCmd("*021D27" & sender.text & vbCr, 2, 1) Then
+            If Not SendCmd("*02" & Plus_EEModelReg & sender.text & vbCr, 2, 1) Then
                 MsgBox("Error Writing Data!", vbCritical, "Data Write Error!")
             Else ' it worked
                 UpdateDOP()
