@@ -1049,7 +1049,7 @@ ErrExit:
                         FreqToolTipText = "VHF 160 0-Band, "
                     End If
                 Else
-                    Hp_Value = CType(Chr(EEModelNum(1)), String)
+                    Hp_Value = Chr(EEModelNum(1))
                     MDLName += Hp_Value
                     If HighPower = True Then
                         FreqToolTipText = "VHF 165 " & Hp_Value & "-Band "
@@ -1068,7 +1068,7 @@ ErrExit:
                         FreqToolTipText = "VHF 260 0-Band, "
                     End If
                 Else
-                    Hp_Value = CType(Chr(EEModelNum(1)), String)
+                    Hp_Value = Chr(EEModelNum(1))
                     MDLName += Hp_Value
                     If HighPower = True Then
                         FreqToolTipText = "VHF 265 " & Hp_Value & "-Band "
@@ -1101,7 +1101,7 @@ ErrExit:
                         FreqToolTipText = "UHF 360 M-Band, "
                     End If
                 Else
-                    Hp_Value = CType(Chr(EEModelNum(1)), String)
+                    Hp_Value = Chr(EEModelNum(1))
                     MDLName += Hp_Value
                     If HighPower = True Then
                         FreqToolTipText = "UHF 365 " & Hp_Value & "-Band "
@@ -1156,7 +1156,7 @@ ErrExit:
                         FreqToolTipText = "UHF 460 T-Band, "
                     End If
                 Else
-                    Hp_Value = CType(Chr(EEModelNum(1)), String)
+                    Hp_Value = Chr(EEModelNum(1))
                     MDLName += Hp_Value
                     If HighPower = True Then
                         FreqToolTipText = "UHF 465 " & Hp_Value & "-Band "
@@ -1167,8 +1167,8 @@ ErrExit:
             Case Else
                 ' An unknown family byte leaves VHFmodel as it was and uses the raw character for
                 ' both the name and the tooltip.
-                MDLName = CType(Chr(EEModelNum(0)), String)
-                FreqToolTipText = CType(Chr(EEModelNum(0)), String)
+                MDLName = Chr(EEModelNum(0))
+                FreqToolTipText = Chr(EEModelNum(0))
 
         End Select
 
@@ -1183,7 +1183,7 @@ ErrExit:
             Case &H4D
                 MDLName += "M"
             Case Else
-                MDLName += CType(Chr(EEModelNum(2)), String)
+                MDLName += Chr(EEModelNum(2))
         End Select
 
         Select Case EEModelNum(3)
@@ -1195,7 +1195,7 @@ ErrExit:
                 frmMain.lblSN2.Text = "Wide"
                 MDLName += "W"
             Case Else
-                MDLName += CType(Chr(EEModelNum(3)), String)
+                MDLName += Chr(EEModelNum(3))
 
         End Select
 
@@ -1222,7 +1222,7 @@ ErrExit:
                 Case &H4C
                     MDLName += "L"
                 Case Else
-                    MDLName += CType(Chr(EEModelNum(5)), String)
+                    MDLName += Chr(EEModelNum(5))
             End Select
         Else
 
@@ -1237,7 +1237,7 @@ ErrExit:
                 Case &H4C
                     MDLName += "L"
                 Case Else
-                    MDLName += CType(Chr(EEModelNum(5)), String)
+                    MDLName += Chr(EEModelNum(5))
             End Select
         End If
 

@@ -413,7 +413,7 @@ Partial Public Class frmMain
             ' CInt throws on non-numeric text. Setting Value outside the scrollbar's
             ' Minimum..Maximum throws ArgumentOutOfRangeException.
             sender.MaxLength = MyLength
-            hsAnalogGain.Value = CInt((rtbAnalogGain.Text))
+            hsAnalogGain.Value = CInt(rtbAnalogGain.Text)
             ' The text is rewritten from the scrollbar value so the box and bar always agree.
             rtbAnalogGain.Text = hsAnalogGain.Value
             OldValue = rtbAnalogGain.Text
@@ -454,7 +454,7 @@ Partial Public Class frmMain
         If (EnterKeypress(rtbNXDNGain, e) And e.KeyChar = vbCr) Then
             e.KeyChar = vbNullChar
             sender.MaxLength = MyLength
-            hsNXDNgain.Value = CInt((rtbNXDNGain.Text))
+            hsNXDNgain.Value = CInt(rtbNXDNGain.Text)
             rtbNXDNGain.Text = hsNXDNgain.Value
             OldValue = rtbNXDNGain.Text
             rtbNXDNGain.SelectionAlignment = HorizontalAlignment.Center
