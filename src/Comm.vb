@@ -1348,7 +1348,7 @@ ErrExit:
         'global string Echo:  the returned characters pushed in
         Dim i As Integer
         Dim TimeNow As Double
-        Dim Swire As Boolean                ' True when the expected number of bytes came back
+        Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
         Dim PB As Double
         Dim x As Integer
@@ -1361,7 +1361,7 @@ ErrExit:
         frmMain.Cursor = Cursors.WaitCursor
         frmMain.SerialPort1.DiscardInBuffer()
         frmMain.SerialPort1.DiscardOutBuffer()
-        Swire = False
+        GotReply = False
         SendCmd = True
         Echo = ""
         i = 0
@@ -1395,11 +1395,11 @@ ErrExit:
             End If
 
             If respondLength >= Count Then
-                Swire = True
+                GotReply = True
             Else
-                Swire = False
+                GotReply = False
             End If
-        Loop Until (i >= 3) Or Swire
+        Loop Until (i >= 3) Or GotReply
 
         If respondLength >= Count Then
             frmMain.SerialPort1.DiscardInBuffer()
@@ -1422,7 +1422,7 @@ ErrExit:
         'global string Echo:  the returned characters pushed in
         Dim i As Integer
         Dim TimeNow As Double
-        Dim Swire As Boolean                ' True when the expected number of bytes came back
+        Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
         Dim PB As Double
         Dim x As Integer
@@ -1431,7 +1431,7 @@ ErrExit:
 
         ' Follows the same retry and timing rules as SendCmd, but with no ping first and an "Error"
         ' reply is not a failure.
-        Swire = False
+        GotReply = False
         SendCmd_NoPing = True
         Echo = ""
         i = 0
@@ -1456,11 +1456,11 @@ ErrExit:
             Next
 
             If respondLength >= Count Then
-                Swire = True
+                GotReply = True
             Else
-                Swire = False
+                GotReply = False
             End If
-        Loop Until (i >= 3) Or Swire
+        Loop Until (i >= 3) Or GotReply
 
         If respondLength >= Count Then
             frmMain.SerialPort1.DiscardInBuffer()
@@ -1482,7 +1482,7 @@ ErrExit:
         'global string Echo:  the returned characters pushed in
         Dim i As Integer
         Dim TimeNow As Double
-        Dim Swire As Boolean                ' True when the expected number of bytes came back
+        Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
         Dim PB As Double
         Dim x As Integer
@@ -1495,7 +1495,7 @@ ErrExit:
         frmMain.Cursor = Cursors.WaitCursor
         frmMain.SerialPort1.DiscardInBuffer()
         frmMain.SerialPort1.DiscardOutBuffer()
-        Swire = False
+        GotReply = False
         SendCmd_2 = True
         Echo = ""
         i = 0
@@ -1527,11 +1527,11 @@ ErrExit:
             ' Success is judged on the bytes just copied into Echo.
             respondLength = UBound(returnData)
             If respondLength >= Count Then
-                Swire = True
+                GotReply = True
             Else
-                Swire = False
+                GotReply = False
             End If
-        Loop Until (i >= 3) Or Swire
+        Loop Until (i >= 3) Or GotReply
 
         If respondLength >= Count Then
             frmMain.SerialPort1.DiscardInBuffer()

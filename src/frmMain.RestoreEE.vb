@@ -375,7 +375,7 @@ AAError:
         Dim tmpString As String
         Dim tmpIvalue As Single
         Dim tInt As Integer
-        Dim nan As Boolean
+        Dim barFull As Boolean
 
         ''read Deviation data
         For index = 0 To 7 '8 total chans
@@ -387,8 +387,8 @@ AAError:
 
             ' The bar wraps to 0 rather than go past its Maximum, since a larger value would
             ' throw.
-            nan = ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum
-            If nan Then ProgressBar1.Value = 0
+            barFull = ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum
+            If barFull Then ProgressBar1.Value = 0
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
         Next
@@ -408,8 +408,8 @@ AAError:
             tmpString = hex2num(formattedHex(outBuf(tInt + 1), 2) & formattedHex(outBuf(tInt), 2))
 
             SendCmd("*18" & formattedString(tmpString, 4) & index & Chr(13), 2, 1)
-            nan = ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum
-            If nan Then ProgressBar1.Value = 0
+            barFull = ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum
+            If barFull Then ProgressBar1.Value = 0
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
         Next
