@@ -1350,7 +1350,7 @@ ErrExit:
         Dim TimeNow As Double
         Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
-        Dim PB As Double
+        Dim WaitStart As Double
         Dim x As Integer
         Dim returnData As Byte()
 
@@ -1370,13 +1370,13 @@ ErrExit:
             frmMain.SerialPort1.Write(Out)
             System.Threading.Thread.Sleep(100)
             ' Sees if there are responses back
-            PB = DateAndTime.Timer
+            WaitStart = DateAndTime.Timer
 
             'Keep looping until we get the data we expect, or we time out, whichever is first.
             Do
                 respondLength = frmMain.SerialPort1.BytesToRead
                 TimeNow = DateAndTime.Timer
-            Loop Until (respondLength >= Count) Or (TimeNow > PB + WaitTime)
+            Loop Until (respondLength >= Count) Or (TimeNow > WaitStart + WaitTime)
 
             ' returnData has respondLength + 1 elements and all of them are copied, so Echo holds
             ' the reply plus a trailing Chr(0). Offsets taken from the end of Echo must allow for
@@ -1424,7 +1424,7 @@ ErrExit:
         Dim TimeNow As Double
         Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
-        Dim PB As Double
+        Dim WaitStart As Double
         Dim x As Integer
         Dim returnData As Byte()
 
@@ -1440,13 +1440,13 @@ ErrExit:
             frmMain.SerialPort1.Write(Out)
             System.Threading.Thread.Sleep(100)
             ' Sees if there are responses back
-            PB = DateAndTime.Timer
+            WaitStart = DateAndTime.Timer
 
             'Keep looping until we get the data we expect, or we time out, whichever is first.
             Do
                 respondLength = frmMain.SerialPort1.BytesToRead
                 TimeNow = DateAndTime.Timer
-            Loop Until (respondLength >= Count) Or (TimeNow > PB + WaitTime)
+            Loop Until (respondLength >= Count) Or (TimeNow > WaitStart + WaitTime)
 
             ReDim returnData(respondLength)
             frmMain.SerialPort1.Read(returnData, 0, respondLength)
@@ -1484,7 +1484,7 @@ ErrExit:
         Dim TimeNow As Double
         Dim GotReply As Boolean             ' True when the expected number of bytes came back
         Dim respondLength As Integer
-        Dim PB As Double
+        Dim WaitStart As Double
         Dim x As Integer
         Dim returnData As Byte()
 
@@ -1504,13 +1504,13 @@ ErrExit:
             i += 1
             System.Threading.Thread.Sleep(100)
             ' Sees if there are responses back
-            PB = DateAndTime.Timer
+            WaitStart = DateAndTime.Timer
 
             'Keep looping until we get the data we expect, or we time out, whichever is first.
             Do
                 respondLength = frmMain.SerialPort1.BytesToRead
                 TimeNow = DateAndTime.Timer
-            Loop Until (respondLength >= Count) Or (TimeNow > PB + WaitTime)
+            Loop Until (respondLength >= Count) Or (TimeNow > WaitStart + WaitTime)
 
             ReDim returnData(respondLength)
             frmMain.SerialPort1.Read(returnData, 0, respondLength)
@@ -1611,7 +1611,7 @@ ErrExit:
     ''' </summary>
     Public Function SendCharReturn(ByVal Out As String, Optional ByVal count As Integer = 2, Optional ByVal waittime As Integer = 1, Optional ByRef Rsp As String = "") As Boolean
         Dim Start As Double
-        Dim TExs As Double
+        Dim TimeNow As Double
         Dim i As Integer
         Dim respondLength As Integer
         Dim returnData() As Byte
@@ -1634,9 +1634,9 @@ ErrExit:
         Start = DateAndTime.Timer
         Do
             respondLength = frmMain.SerialPort1.BytesToRead
-            TExs = DateAndTime.Timer
+            TimeNow = DateAndTime.Timer
 
-        Loop Until respondLength >= count Or TExs > Start + waittime
+        Loop Until respondLength >= count Or TimeNow > Start + waittime
 
         ' Sees if there are responses back
         respondLength = frmMain.SerialPort1.BytesToRead
