@@ -397,9 +397,7 @@ AAError:
         ' Low byte first, as the image holds it.
         tmpString = formattedHex(outBuf(8282), 2) & formattedHex(outBuf(8283), 2)
         SendCmd("*02" & formattedHexint(8282, 4) & tmpString & Chr(13), 1, 1)
-        If ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum Then ProgressBar1.Value = 0
-        ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
-        ProgressBar1.Refresh()
+        UpdateProgressBar(ProgressBar1, ProgBar1Num)
 
         ''Read MTCSS/MDCS setting
         For index = 0 To 7
@@ -415,9 +413,7 @@ AAError:
         Next
         tmpString = formattedHex(outBuf(8280), 2) & formattedHex(outBuf(8281), 2)
         SendCmd("*02" & formattedHexint(8280, 4) & tmpString & Chr(13), 1, 1)
-        If ProgressBar1.Value + ProgBar1Num > ProgressBar1.Maximum Then ProgressBar1.Value = 0
-        ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
-        ProgressBar1.Refresh()
+        UpdateProgressBar(ProgressBar1, ProgBar1Num)
 
         ''Read Sq Settings
         currAlignmentData.CarDetOnSet(0, 0) = outBuf(7590)
