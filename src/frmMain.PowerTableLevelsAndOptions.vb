@@ -43,18 +43,18 @@ Partial Public Class frmMain
             End If
 
             ' An existing selection is overwritten in place, and no re-sort happens on this path.
-            If PwrTblPwrLvlIndex < LastPower Then
+            If PwrTblPwrLvlIndex <= LastPower Then
                 ' Change the selected power entry
                 PwrTblPwrLvl(PwrTblPwrLvlIndex) = sender.Text * 100
             Else
                 ' Add a new power entry and sort the table 
-                LastPower += 1 ' increment the Last power
                 For I = 0 To 12
                     If PwrTblPwrLvl(I) = sender.Text * 100 Then
                         Exit For ' When match is found I will be the index of the start of the move
                     End If
 
                     If PwrTblPwrLvl(I) > sender.Text * 100 Then
+                        LastPower += 1 ' increment the Last power
                         ' Grab the index of the end of the move
                         For K = 12 To I Step -1 ' move the horizontal into the newly created index
                             If K = 0 Then Exit For

@@ -55,6 +55,25 @@ Public Class SlipTests
         End Using
     End Sub
 
+    ' With one power level, typing that level again in the add slot adds nothing, and editing
+    ' the last level changes it in place.
+    <Fact>
+    Public Sub PowerLevelEditsKeepTheTableLength()
+        Using radio As New Radio("powerlevels", image:=Sub(m) BitConverter.GetBytes(CShort(0)).CopyTo(m, 8168))
+            Ui.Run(Sub()
+                       Ui.ReadRadio()
+                       Main.cmbPwrTblPwrLvl.SelectedIndex = 1
+                       Main.cmbPwrTblPwrLvl.Text = "5"
+                       Ui.Press(Main.cmbPwrTblPwrLvl, vbCr)
+                       Assert.Equal(2, Main.cmbPwrTblPwrLvl.Items.Count)
+                       Main.cmbPwrTblPwrLvl.SelectedIndex = 0
+                       Main.cmbPwrTblPwrLvl.Text = "3"
+                       Ui.Press(Main.cmbPwrTblPwrLvl, vbCr)
+                       Assert.Equal({"3", "Not Selected or Add"}, Main.cmbPwrTblPwrLvl.Items.Cast(Of Object).Select(Function(x) x.ToString()))
+                   End Sub)
+        End Using
+    End Sub
+
     ' Busy-channel lockout on channel 6 keeps the channel's other option bits.
     <Fact>
     Public Sub BclOnChannel6KeepsTheOtherOptions()
