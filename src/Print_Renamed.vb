@@ -1556,7 +1556,7 @@ Module Print_Renamed
         ChTxCallID = ChTxCallID & PwrChnl(0, 12) & vbCrLf : PBox.AppendText(ChTxCallID)
 
         lines += 1
-        ' Rows 1 to 3 print only when their frequency slot is in use.
+        ' Rows 1 to 4 print only when their frequency slot is in use.
         If PwrFrq(1) <> "" Then
             ChTxCallID = PwrFrq(1) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(25))
             ChTxCallID = ChTxCallID & PwrChnl(1, 0) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(30))
@@ -1607,6 +1607,23 @@ Module Print_Renamed
             ChTxCallID = ChTxCallID & PwrChnl(3, 10) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(80))
             ChTxCallID = ChTxCallID & PwrChnl(3, 11) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(85))
             ChTxCallID = ChTxCallID & PwrChnl(3, 12) & vbCrLf : PBox.AppendText(ChTxCallID)
+            lines += 1
+        End If
+        If PwrFrq(4) <> "" Then
+            ChTxCallID = PwrFrq(4) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(25))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 0) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(30))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 1) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(35))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 2) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(40))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 3) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(45))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 4) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(50))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 5) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(55))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 6) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(60))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 7) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(65))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 8) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(70))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 9) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(75))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 10) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(80))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 11) : ChTxCallID = PadwithSpaces(ChTxCallID, CShort(85))
+            ChTxCallID = ChTxCallID & PwrChnl(4, 12) & vbCrLf : PBox.AppendText(ChTxCallID)
             lines += 1
         End If
     End Sub

@@ -48,11 +48,15 @@ Public Class PrintTests
         Return text
     End Function
 
-    ' File > Print Preview lays out the same report and shows it; File > Print after it still
-    ' prints the report.
+    ' File > Print Preview lays out the same report, with a row for each of the power table's
+    ' five frequencies, and shows it; File > Print after it still prints the report.
     <Fact>
     Public Sub PrintPreviewShowsTheReport()
-        Using radio As New Radio("preview")
+        Using radio As New Radio("preview", image:=Sub(m)
+                                                      For f = 0 To 4
+                                                          BitConverter.GetBytes(450000000 + 5000000 * f).CopyTo(m, 8260 + 4 * f)
+                                                      Next
+                                                  End Sub)
             Dim before = If(Directory.Exists(Printed), Directory.GetFiles(Printed), New String() {})
             Ui.Run(Sub()
                        Ui.ReadRadio()
@@ -61,6 +65,7 @@ Public Class PrintTests
                            Assert.Single(d.Seen)
                        End Using
                        Assert.StartsWith("RALREDOR MODEL: DTX-NXDN-360-GBN9D-NXDN", PBox.Text)
+                       Assert.Contains(vbLf & "470000000 ", PBox.Text)
                        Using d As New Dialogs(Dialogs.Click("OK"))
                            Main.Print.PerformClick()
                        End Using
