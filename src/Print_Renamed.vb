@@ -32,7 +32,8 @@ Module Print_Renamed
     Public CHtextwidth As Integer
     ''' <summary>
     ''' Shows the page setup dialog on fresh default PageSettings and PrinterSettings each time, so
-    ''' it never opens on an earlier choice. The dialog result is not acted on here.
+    ''' it never opens on an earlier choice. On OK the choice becomes the print document's page
+    ''' settings.
     ''' </summary>
     Public Sub Page_Setup()
 
@@ -40,6 +41,7 @@ Module Print_Renamed
         PageSetupDialog1.PrinterSettings = New PrinterSettings()
         PageSetupDialog1.ShowNetwork = False 'Disable the network button.
         Dim res As DialogResult = PageSetupDialog1.ShowDialog()
+        If res = DialogResult.OK Then PrintDocument1.DefaultPageSettings = PageSetupDialog1.PageSettings
 
     End Sub
     ''' <summary>
