@@ -375,6 +375,7 @@ Partial Public Class frmMain
         End If
 
         PingRadio()
+        SerialPort1.Write(s)
         UpdateDLP()
 
         Cursor = Cursors.Default
