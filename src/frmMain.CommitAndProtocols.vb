@@ -23,10 +23,9 @@ Partial Public Class frmMain
         'Must be saved, in case it was just changed.
         UpdateDOP()
 
-        SendCmd("*04" & Chr(&HD), 1, 1) '   Save radio values to PIC ROM
-        ' This is cleared right after the save command is sent. The SendCmd result is not checked
-        ' here.
-        ChangesMade = 0                     '   All changes have been saved to ROM now.
+        If SendCmd("*04" & Chr(&HD), 1, 1) Then '   Save radio values to PIC ROM
+            ChangesMade = 0                     '   All changes have been saved to ROM now.
+        End If
         Me.Cursor = Cursors.Default                 'Reset to the default mouse cursor
     End Sub
 
